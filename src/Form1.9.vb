@@ -1,7 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public Delegate Sub DelegateForm(ByVal name As String)
     ''' <summary>
     ''' A match with the fixed code shows GroupBox7; anything else hides it again. Messages appear
     ''' only for Language "en", "zh-CHS" or "zh-CHT". Any other value changes visibility without a

@@ -88,6 +88,10 @@ Module publicva
     Public F_COM_TrueOrFlase As Boolean = False
     Public F_RSR232_End As Boolean = False
     Public F_None As Boolean = False
+    ''' <summary>
+    ''' Picks the frequency byte layout: False is BCD, most significant byte first.
+    ''' </summary>
+    Public G_FGet_Freq As Boolean = False
 
 
     Public Temp_TAB(256) As Integer
