@@ -537,7 +537,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TextBox差频值_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox差频值_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox差频值.KeyPress
 
         If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Or e.KeyChar = "." Then
             If e.KeyChar = "." And InStr(TextBox差频值.Text, ".") > 0 Then '需要检查是否已经有小数点--InStr函数可求子字符串在字符串中出现的位置，若大于零，则存在
@@ -567,7 +567,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub COMToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub COMToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COMToolStripMenuItem.Click
         Dim Index As Integer
 
 
@@ -587,7 +587,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub COMToolStripMenuItem_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub COMToolStripMenuItem_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COMToolStripMenuItem.MouseLeave
         ToolStripStatusLabel端口.Text = COMToolStripMenuItem.ComboBox.Text
         ' The port name is applied only here and at load, so a chosen port takes effect when the
         ' pointer leaves the menu.
@@ -606,7 +606,7 @@ Partial Public Class Form1
         e.Graphics.DrawLine(Pens.Black, GroupBox1.Width - 2, 7, GroupBox1.Width - 2, GroupBox1.Height - 2)
 
     End Sub
-    Private Sub GroupBox4_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub GroupBox4_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles GroupBox4.Paint
 
         e.Graphics.DrawLine(Pens.Black, 1, 7, 8, 7)
         e.Graphics.DrawLine(Pens.Black, e.Graphics.MeasureString(GroupBox4.Text, GroupBox4.Font).Width + 8, 7, GroupBox4.Width - 2, 7)
@@ -628,7 +628,7 @@ Partial Public Class Form1
         e.Graphics.DrawString(RowNum, DataGridView1.DefaultCellStyle.Font, HeadBrush, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 5)
     End Sub
     'Reading MenuItem
-    Private Sub 读频RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 读频RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读频RToolStripMenuItem.Click
 
         'Turn off Datagridview editor
         DataGridView1.EndEdit()
@@ -642,11 +642,11 @@ Partial Public Class Form1
 
     End Sub
     'About us
-    Private Sub 关于TCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 关于TCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关于TCToolStripMenuItem.Click
         AboutBox关于.ShowDialog()
     End Sub
     'Writing MenuItem
-    Private Sub 写频WToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 写频WToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 写频WToolStripMenuItem.Click
         ' Commits a cell still in edit mode so its value goes into the write.
         DataGridView1.EndEdit()
         '打开设置密码
@@ -657,7 +657,7 @@ Partial Public Class Form1
         写频提示框.ShowDialog()
     End Sub
     'New File MenuItem
-    Private Sub 新建NToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 新建NToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新建NToolStripMenuItem.Click
         Dim Index As Integer
         'Turn off Datagridview editor
         DataGridView1.EndEdit()
@@ -671,7 +671,7 @@ Partial Public Class Form1
 
     End Sub
     'Open File MenuItem
-    Private Sub 打开OToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 打开OToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打开OToolStripMenuItem.Click
         'Turn off Datagridview editor
         DataGridView1.EndEdit()
 
@@ -688,7 +688,7 @@ Partial Public Class Form1
 
     End Sub
     'Save MenuItem
-    Private Sub 保存SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 保存SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 保存SToolStripMenuItem.Click
 
         'Turn off Datagridview editor
         DataGridView1.EndEdit()
@@ -705,29 +705,29 @@ Partial Public Class Form1
         End If
     End Sub
     'Exit MenuItem
-    Private Sub 退出XToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 退出XToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 退出XToolStripMenuItem.Click
 
         Me.Close()
     End Sub
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Me.新建NToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Me.打开OToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Me.保存SToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         Me.写频WToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         Me.读频RToolStripMenuItem.PerformClick()
     End Sub
 

@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' only for Language "en", "zh-CHS" or "zh-CHT". Any other value changes visibility without a
     ''' message.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         If Me.TextBox密码.Text = "771081" Then
 
@@ -193,7 +193,7 @@ Partial Public Class Form1
     ''' Accepts only uppercase D, N, I, digits, "." and Backspace. Handled = True drops any other
     ''' key.
     ''' </summary>
-    Private Sub ComboBox亚音频编码_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ComboBox亚音频编码_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ComboBox亚音频编码.KeyPress
         If e.KeyChar = "D" Or e.KeyChar = "N" Or e.KeyChar = "I" Or Char.IsDigit(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
@@ -205,7 +205,7 @@ Partial Public Class Form1
     ''' Any invalid entry resets the box to its first item. A valid number is rewritten in "###.0"
     ''' form, e.g. "100" becomes "100.0".
     ''' </summary>
-    Private Sub ComboBox亚音频解码_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub ComboBox亚音频解码_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ComboBox亚音频解码.Validating
         Dim Cmb As String = Me.ComboBox亚音频解码.Text
         Dim dValue As Double
         ' The length test guards Substring on an empty box; empty text goes to the numeric branch.
@@ -235,7 +235,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ComboBox亚音频解码_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ComboBox亚音频解码_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ComboBox亚音频解码.KeyPress
         If e.KeyChar = "D" Or e.KeyChar = "N" Or e.KeyChar = "I" Or Char.IsDigit(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
@@ -246,7 +246,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same rules as the decode box.
     ''' </summary>
-    Private Sub ComboBox亚音频编码_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub ComboBox亚音频编码_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ComboBox亚音频编码.Validating
         Dim Cmb As String = Me.ComboBox亚音频编码.Text
         Dim SXValue As Double
         If Cmb.Length > 0 AndAlso Cmb.Substring(0, 1) = "D" Then
