@@ -18,16 +18,17 @@ Partial Public Class Form1
         If (G_FGet_Freq) Then
             tempValue = BitConverter.ToUInt32(Temp_TAB, 0)
         Else
-            ' Bytes are BCD, most significant digits in byte 3; the sum is in 10 Hz units. Bytes
-            ' 00 25 45 14 give 14452500, times 10 is 144525000 Hz, shown as "144.52500".
-            tempValue = tempValue + (((Temp_TAB(3) And &HF0) >> 4) * 10000000)
-            tempValue = tempValue + (Temp_TAB(3) And &HF) * 1000000
-            tempValue = tempValue + (((Temp_TAB(2) And &HF0) >> 4) * 100000)
-            tempValue = tempValue + (Temp_TAB(2) And &HF) * 10000
-            tempValue = tempValue + (((Temp_TAB(1) And &HF0) >> 4) * 1000)
-            tempValue = tempValue + (Temp_TAB(1) And &HF) * 100
-            tempValue = tempValue + (((Temp_TAB(0) And &HF0) >> 4) * 10)
-            tempValue = tempValue + (Temp_TAB(0) And &HF) * 1
+            ' Bytes are BCD, most significant digits in byte 0, as SFT_Freq_Write stores them; the
+            ' sum is in 10 Hz units. Bytes 00 06 00 00 give 60000, times 10 is 600000 Hz, shown
+            ' as "000.60000".
+            tempValue = tempValue + (((Temp_TAB(0) And &HF0) >> 4) * 10000000)
+            tempValue = tempValue + (Temp_TAB(0) And &HF) * 1000000
+            tempValue = tempValue + (((Temp_TAB(1) And &HF0) >> 4) * 100000)
+            tempValue = tempValue + (Temp_TAB(1) And &HF) * 10000
+            tempValue = tempValue + (((Temp_TAB(2) And &HF0) >> 4) * 1000)
+            tempValue = tempValue + (Temp_TAB(2) And &HF) * 100
+            tempValue = tempValue + (((Temp_TAB(3) And &HF0) >> 4) * 10)
+            tempValue = tempValue + (Temp_TAB(3) And &HF) * 1
             tempValue = tempValue * 10
         End If
 
@@ -45,6 +46,32 @@ Partial Public Class Form1
         End If
 
         Return (Temp_string)
+    End Function
+    ''' <summary>
+    ''' Reads the 4-byte frequency Channel_Freq_Write stores: BCD, most significant byte first, in
+    ''' 10 Hz units. Bytes 14 45 25 00 show as "144.52500". Outside MinFreq to MaxFreq (an empty
+    ''' channel's FF FF FF FF among them) the text is "".
+    ''' </summary>
+    Function Channel_Freq(ByVal Address As Integer)
+        Dim i As Integer
+        Dim tempValue As Double = 0
+        If (G_FGet_Freq) Then
+            '二进制，高字节在前，单位Hz
+            For i = 0 To 3
+                tempValue = tempValue * 256 + Channel_Data_Byte(Address + i)
+            Next
+        Else
+            '每字节两位BCD数字
+            For i = 0 To 3
+                tempValue = tempValue * 100 + ((Channel_Data_Byte(Address + i) And &HF0) >> 4) * 10 + (Channel_Data_Byte(Address + i) And &HF)
+            Next
+            tempValue = tempValue * 10
+        End If
+
+        If tempValue > MaxFreq Or tempValue < MinFreq Then
+            Return ("")
+        End If
+        Return (String.Format("{0:000.00000}", tempValue / 1000000))
     End Function
     Function Channel_Name(ByVal Address As Integer)
 

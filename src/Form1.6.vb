@@ -375,16 +375,7 @@ Partial Public Class Form1
         Channel_Freq_Write(i + 7, TextBox中频.Text) '中频
 
         '-----------密码设置---------------
-        i = &HAC
-        System_Name_3_Byte = System.Text.Encoding.Default.GetBytes(TextBox确认新密码.Text.ToString)
-        ' Only the first three raw bytes of the password are kept. Missing bytes become 0xFF.
-        For j = 0 To 2
-            If j > UBound(System_Name_3_Byte) Then
-                Channel_Data_Byte(j + i) = &HFF
-            Else
-                Channel_Data_Byte(j + i) = System_Name_3_Byte(j)
-            End If
-        Next
+        Parrword_Write(TextBox确认新密码.Text)
 
 
         '-----------电压设置---------------
@@ -1198,6 +1189,24 @@ Partial Public Class Form1
 
         '-----------厂家信息---------------
         i = &HB80
+    End Sub
+
+    ''' <summary>
+    ''' 密码设置: the new password into bytes C_ParrwordAddress to +2. Channel_Data_Write and the
+    ''' password change (F_WriteParrword) both call it with TextBox确认新密码's text.
+    ''' </summary>
+    Sub Parrword_Write(ByVal Parrword_Text As String)
+        Dim j As Integer
+        Dim Parrword_Byte() As Byte
+        Parrword_Byte = System.Text.Encoding.Default.GetBytes(Parrword_Text)
+        ' Only the first three raw bytes of the password are kept. Missing bytes become 0xFF.
+        For j = 0 To 2
+            If j > UBound(Parrword_Byte) Then
+                Channel_Data_Byte(j + C_ParrwordAddress) = &HFF
+            Else
+                Channel_Data_Byte(j + C_ParrwordAddress) = Parrword_Byte(j)
+            End If
+        Next
     End Sub
 
 End Class

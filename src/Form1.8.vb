@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         RSR232Time = RSR232Time - 1
         Time_Count = Time_Count + 1
 
@@ -27,8 +27,11 @@ Partial Public Class Form1
                     RSR232_OverTime_Exit()
                 Else
                     '-------------------------------------------------------------------------
-                    '设置“在输入流中尝试读取序列是否遇到终止字节时发生的行为”属性
-                    SerialPort1.DiscardNull = True
+                    '保留收到的空字节(0x00)
+                    ' Frames are binary: addresses and image bytes are often 0x00, so nulls must
+                    ' not be dropped. Mono never drops them, and throws NotImplementedException
+                    ' on any DiscardNull get or set, so it is left alone there.
+                    If System.Type.GetType("Mono.Runtime") Is Nothing Then SerialPort1.DiscardNull = False
                     '-------------------------------------------------------------------------
                     '串行端口打开的话，就先关掉
                     If SerialPort1.IsOpen = True Then
@@ -129,6 +132,273 @@ Partial Public Class Form1
 
     End Sub
 
+#Region "串口读写"
+    '本次要传送的块地址（每块16字节）
+    Dim RSR232_Block_TAB() As Integer
+    '密码修改的新密码，开始时从 TextBox确认新密码 取出，接收线程不碰控件
+    Dim RSR232_New_Parrword As String = ""
+    'Mono 下的接收轮询线程
+    Dim RSR232_Poll_Thread As System.Threading.Thread = Nothing
+    Dim RSR232_Poll_Lock As New Object
+
+    ''' <summary>
+    ''' The dialogs' Button1 starts a transfer here with C_UART_COM_READDATA (读频提示框) or
+    ''' C_UART_COM_WRITEDATA (写频提示框). Timer1_Tick then watches it, and closes it when
+    ''' F_RSR232_End is set.
+    ''' </summary>
+    Public Sub RSR232_Start(ByVal Com As Byte)
+        '写频先由界面生成镜像；密码修改只改读回的密码块
+        If Com = C_UART_COM_WRITEDATA And F_WriteParrword = False Then
+            Channel_Data_Write()
+        End If
+        RSR232_New_Parrword = TextBox确认新密码.Text
+        Get_Parrword()
+        RSR232_Block_List()
+        '进度条最大值 = 要传送的字节数
+        Select Case Com
+            Case C_UART_COM_READDATA
+                读频提示框.ProgressBar读频.Maximum = (UBound(RSR232_Block_TAB) + 1) * C_UART_RWDATALength
+            Case C_UART_COM_WRITEDATA
+                写频提示框.ProgressBar写频.Maximum = (UBound(RSR232_Block_TAB) + 1) * C_UART_RWDATALength
+        End Select
+        JianDouValue = 0
+        DataTAB_Index = 0
+        Rsr232ReceivedBuffe_Index = 0
+        COM_Count = 0
+        F_RSR232_End = False
+        RSR232Com = Com
+        RSR232Time = C_UART_TIMEOUT
+        ' A port that will not open is treated like one that does not answer: Timer1_Tick's
+        ' timeout moves on to the next port.
+        Try
+            If SerialPort1.IsOpen = False Then
+                SerialPort1.Open()
+            End If
+        Catch ex As Exception
+        End Try
+        UART_Send_COM_START()
+        Timer1.Enabled = True
+    End Sub
+
+    '各模式的块地址表
+    Sub RSR232_Block_List()
+        Dim Address As Integer
+        Dim n As Integer = 0
+        If F_WriteParrword Or F_ReadParrword Then
+            '密码：读(0)后写(1)，或两块都读
+            RSR232_Block_TAB = Parrword_I2CAddress_TAB.Clone()
+        ElseIf F_Debugging Then
+            '调试参数块
+            RSR232_Block_TAB = Debug_I2CAddress_TAB.Clone()
+        Else
+            ReDim RSR232_Block_TAB(C_DataTABSum \ C_UART_RWDATALength)
+            ' Whole blocks from 0 to &H1FF0. F_Debugging_Type moves them all; a plain read or
+            ' write leaves out the Debug_I2CAddress_TAB blocks.
+            For Address = 0 To C_DataTABSum - C_UART_RWDATALength Step C_UART_RWDATALength
+                If F_Debugging_Type Or Array.IndexOf(Debug_I2CAddress_TAB, Address) < 0 Then
+                    RSR232_Block_TAB(n) = Address
+                    n = n + 1
+                End If
+            Next
+            ReDim Preserve RSR232_Block_TAB(n - 1)
+        End If
+    End Sub
+
+    '发送起始命令和三个密码字节（握手），块从头开始
+    Sub UART_Send_COM_START()
+        'Mono 不产生 DataReceived 事件：由后台线程轮询接收
+        If System.Type.GetType("Mono.Runtime") IsNot Nothing Then
+            SyncLock RSR232_Poll_Lock
+                If RSR232_Poll_Thread Is Nothing Then
+                    RSR232_Poll_Thread = New System.Threading.Thread(AddressOf RSR232_Poll)
+                    RSR232_Poll_Thread.IsBackground = True
+                    RSR232_Poll_Thread.Start()
+                End If
+            End SyncLock
+        End If
+        SyncLock Rsr232ReceivedBuffe
+            DataTAB_Index = 0
+            JianDouValue = 0
+            Rsr232ReceivedBuffe_Index = 0
+            RSR232Stact = 1 '等握手应答
+            Rsr232SendBuffe(0) = C_UART_COM_START
+            Rsr232SendBuffe(1) = Parrword_Byte_Tab(0)
+            Rsr232SendBuffe(2) = Parrword_Byte_Tab(1)
+            Rsr232SendBuffe(3) = Parrword_Byte_Tab(2)
+            RSR232_Write(4)
+        End SyncLock
+    End Sub
+
+    '结束命令：写完 C_UART_COM_Restart(保存)，读完 C_UART_COM_NotChanged
+    Sub RSR232_SendCom(ByVal x As Byte)
+        Rsr232SendBuffe(0) = C_UART_COM_CLOSE
+        Rsr232SendBuffe(1) = x
+        RSR232_Write(2)
+    End Sub
+
+    '发送 Rsr232SendBuffe 的前 Count 字节；端口没开就不发，由超时处理
+    Sub RSR232_Write(ByVal Count As Integer)
+        Try
+            SerialPort1.Write(Rsr232SendBuffe, 0, Count)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    '超时、完成或密码错误后收尾
+    Sub RSR232_OverTime_Exit()
+        Timer1.Enabled = False
+        If SerialPort1.IsOpen = True Then
+            SerialPort1.Close()
+        End If
+        RSR232Stact = 0
+        F_RSR232_End = False
+        Select Case RSR232Com
+            Case C_UART_COM_READDATA
+                CloseForm("读频提示框")
+            Case C_UART_COM_WRITEDATA
+                CloseForm("写频提示框")
+        End Select
+    End Sub
+
+    '握手回 C_UART_COM_ERROR：在UI线程上结束传输，提示密码错误
+    Sub RSR232_Parrword_Error()
+        ' The transfer is shut first, so Timer1 cannot time out behind the message box.
+        RSR232_OverTime_Exit()
+        Select Case Language
+            Case "en"
+                Call MsgBox("Password error, please check the write password and try again!!!", vbExclamation + vbDefaultButton1, Type)
+            Case "zh-CHS"
+                Call MsgBox("写频密码错误，请检查后重试!!!", vbExclamation + vbDefaultButton1, Type)
+        End Select
+    End Sub
+
+    '发送当前块(DataTAB_Index)的读或写命令
+    Sub RSR232_Send_Block()
+        Dim i As Integer
+        Dim Address As Integer = RSR232_Block_TAB(DataTAB_Index)
+        RSR232Page = Address >> 8
+        RSR232Add = Address And &HFF
+        RSR232ByteJS = C_UART_RWDATALength
+        Rsr232SendBuffe(1) = RSR232Page
+        Rsr232SendBuffe(2) = RSR232Add
+        Rsr232SendBuffe(3) = RSR232ByteJS
+        ' Every block of a read is read. The password change reads its first block and writes the
+        ' second.
+        If RSR232Com = C_UART_COM_READDATA Or (F_WriteParrword And DataTAB_Index = 0) Then
+            RSR232Stact = 2 '等读应答
+            Rsr232SendBuffe(0) = C_UART_COM_READDATA
+            RSR232_Write(4)
+        Else
+            RSR232Stact = 3 '等写应答
+            Rsr232SendBuffe(0) = C_UART_COM_WRITEDATA
+            For i = 0 To RSR232ByteJS - 1
+                Rsr232SendBuffe(4 + i) = Channel_Data_Byte(Address + i)
+            Next
+            RSR232_Write(4 + RSR232ByteJS)
+        End If
+    End Sub
+
+    '一块完成：进度加16，发下一块；最后一块后置 F_RSR232_End，由 Timer1_Tick 收尾
+    Sub RSR232_Next_Block()
+        Rsr232ReceivedBuffe_Index = 0
+        RSR232Time = C_UART_TIMEOUT
+        JianDouValue = JianDouValue + C_UART_RWDATALength
+        DataTAB_Index = DataTAB_Index + 1
+        If DataTAB_Index > UBound(RSR232_Block_TAB) Then
+            RSR232Stact = 0
+            F_RSR232_End = True
+        Else
+            RSR232_Send_Block()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs on a worker thread (or RSR232_Poll under Mono) and touches no control; the password
+    ''' error goes to the UI thread with BeginInvoke, so closing the port never waits on it.
+    ''' RSR232Stact: 1 handshake, 2 read answer (4 echoed bytes and 16 data bytes), 3 write answer.
+    ''' </summary>
+    Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
+        Dim i As Integer
+        Dim Count As Integer
+        Dim Address As Integer
+        SyncLock Rsr232ReceivedBuffe
+            Try
+                Count = Math.Min(SerialPort1.BytesToRead, Rsr232ReceivedBuffe.Length - Rsr232ReceivedBuffe_Index)
+                Rsr232ReceivedBuffe_Index += SerialPort1.Read(Rsr232ReceivedBuffe, Rsr232ReceivedBuffe_Index, Count)
+            Catch ex As Exception
+                '端口已关
+                Exit Sub
+            End Try
+            If Rsr232ReceivedBuffe_Index = 0 Then Exit Sub
+            Select Case RSR232Stact
+                Case 1 '握手应答
+                    If Rsr232ReceivedBuffe(0) = C_UART_COM_TURE Then
+                        Rsr232ReceivedBuffe_Index = 0
+                        RSR232Time = C_UART_TIMEOUT
+                        RSR232_Send_Block()
+                    ElseIf Rsr232ReceivedBuffe(0) = C_UART_COM_ERROR Then
+                        '密码错误
+                        Rsr232ReceivedBuffe_Index = 0
+                        RSR232Stact = 0
+                        RSR232Time = C_UART_TIMEOUT
+                        Me.BeginInvoke(New MethodInvoker(AddressOf RSR232_Parrword_Error))
+                    Else
+                        Rsr232ReceivedBuffe_Index = 0
+                    End If
+                Case 2 '读应答
+                    If Rsr232ReceivedBuffe_Index >= 4 + RSR232ByteJS Then
+                        If Rsr232ReceivedBuffe(0) = C_UART_COM_READDATA And Rsr232ReceivedBuffe(1) = RSR232Page And Rsr232ReceivedBuffe(2) = RSR232Add Then
+                            Address = RSR232_Block_TAB(DataTAB_Index)
+                            For i = 0 To RSR232ByteJS - 1
+                                Channel_Data_Byte(Address + i) = Rsr232ReceivedBuffe(4 + i)
+                            Next
+                            '密码修改：读回的块换上新密码再写
+                            If F_WriteParrword Then
+                                Parrword_Write(RSR232_New_Parrword)
+                            End If
+                            RSR232_Next_Block()
+                        Else
+                            ' Not the echo of this block: dropped, and the timeout retries.
+                            Rsr232ReceivedBuffe_Index = 0
+                        End If
+                    End If
+                Case 3 '写应答
+                    If Rsr232ReceivedBuffe(0) = C_UART_COM_TURE Then
+                        RSR232_Next_Block()
+                    Else
+                        Rsr232ReceivedBuffe_Index = 0
+                    End If
+                Case Else '不在传输中，丢掉
+                    Rsr232ReceivedBuffe_Index = 0
+            End Select
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Mono on Linux never raises DataReceived, so there this thread polls the port and calls the
+    ''' same handler. It ends once it finds the port closed; UART_Send_COM_START starts it again.
+    ''' </summary>
+    Sub RSR232_Poll()
+        Do
+            Try
+                If SerialPort1.BytesToRead > 0 Then
+                    SerialPort1_DataReceived(SerialPort1, Nothing)
+                Else
+                    System.Threading.Thread.Sleep(2)
+                End If
+            Catch ex As Exception
+                SyncLock RSR232_Poll_Lock
+                    If SerialPort1.IsOpen = False Then
+                        RSR232_Poll_Thread = Nothing
+                        Exit Do
+                    End If
+                End SyncLock
+                System.Threading.Thread.Sleep(2)
+            End Try
+        Loop
+    End Sub
+#End Region
+
 
     Dim MaxFreq As Double = 600000000 '发射上限
     Dim MinFreq As Double = 100000000 '发射下限
@@ -227,7 +497,7 @@ Partial Public Class Form1
     End Sub
 
     '语言
-    Private Sub ToolStripLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel1.Click
         ' Commits the cell being edited so the table written below includes it. The table is
         ' saved, the combo columns are refilled in the new language, and only then is the table
         ' read back.
@@ -241,7 +511,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStripLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel2.Click
         DataGridView1.EndEdit()
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en")
         Language = System.Threading.Thread.CurrentThread.CurrentUICulture.ToString
@@ -260,7 +530,7 @@ Partial Public Class Form1
             Call ApplyResouce(c, res)
             ' Tool strip items live in Items, not in Controls, so they are walked by the ToolStrip
             ' overload.
-            If c.GetType().IsSubclassOf(GetType(ToolStrip)) Then
+            If TypeOf c Is ToolStrip Then
                 Call ApplyResouce(DirectCast(c, ToolStrip), res)
             End If
             If TypeOf c Is ComboBox Then
@@ -483,7 +753,7 @@ Partial Public Class Form1
     ''' "-" and offset 0.6 gives 144.40000. If the result falls outside the transmit range, the
     ''' channel drops back to simplex: TX equals RX, offset zero, direction "=".
     ''' </summary>
-    Private Sub ComboBox差频方向_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox差频方向_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox差频方向.LostFocus
         Dim SFTFreq As Double
         If TextBox差频值.Text = "" Then
             SFTFreq = 0
@@ -519,7 +789,7 @@ Partial Public Class Form1
         End Select
     End Sub
 
-    Private Sub TextBox差频值_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox差频值_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox差频值.LostFocus
         Dim SFTFreq As Double
         If TextBox差频值.Text = "" Then
             SFTFreq = 0
@@ -540,7 +810,7 @@ Partial Public Class Form1
         End Select
     End Sub
 
-    Private Sub TextBoxPTTID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBoxPTTID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxPTTID.KeyPress
         ' Accepts only DTMF characters: digits, # and *, A to D in either case, and backspace
         ' (Chr(8)). Handled = True discards every other key.
         If Char.IsDigit(e.KeyChar) Or CStr(e.KeyChar) = "#" Or CStr(e.KeyChar) = "*" Or CStr(e.KeyChar) = "A" Or CStr(e.KeyChar) = "B" Or CStr(e.KeyChar) = "C" Or CStr(e.KeyChar) = "D" Or e.KeyChar = Chr(8) Or CStr(e.KeyChar) = "a" Or CStr(e.KeyChar) = "b" Or CStr(e.KeyChar) = "c" Or CStr(e.KeyChar) = "d" Then
