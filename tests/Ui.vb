@@ -16,8 +16,8 @@ Module Ui
     Public Main As Form1
 
     ''' <summary>
-    ''' Runs work on the UI thread and waits for it. Each modal dialog other than a message box is
-    ''' handed to onDialog once each time it is shown.
+    ''' Runs work on the UI thread and waits for it. Each dialog that shows, other than a message
+    ''' box, is handed to onDialog at every tick of the answering timer.
     ''' </summary>
     Sub Run(ByVal work As Action, Optional ByVal onDialog As Action(Of Form) = Nothing, Optional ByVal seconds As Integer = 60)
         If UiThread Is Nothing OrElse Not UiThread.IsAlive Then
@@ -37,9 +37,8 @@ Module Ui
         Failure = Nothing
         Dim Done As New ManualResetEvent(False)
         Main.BeginInvoke(New MethodInvoker(Sub()
-                                               Dim Seen As New List(Of Form)
                                                Dim Answer As New System.Windows.Forms.Timer With {.Interval = 50}
-                                               AddHandler Answer.Tick, Sub() Answer_Open(Seen, onDialog)
+                                               AddHandler Answer.Tick, Sub() Answer_Open(onDialog)
                                                Answer.Start()
                                                Try
                                                    work()
@@ -53,15 +52,13 @@ Module Ui
         If Failure IsNot Nothing Then Throw New Exception("on the UI thread: " & Failure.Message, Failure)
     End Sub
 
-    Private Sub Answer_Open(ByVal Seen As List(Of Form), ByVal onDialog As Action(Of Form))
-        Seen.RemoveAll(Function(f) Not f.Visible)
+    Private Sub Answer_Open(ByVal onDialog As Action(Of Form))
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 f.Close()
-            ElseIf f IsNot Main AndAlso f.Visible AndAlso Not Seen.Contains(f) Then
-                Seen.Add(f)
-                If onDialog IsNot Nothing Then onDialog(f)
+            ElseIf f IsNot Main AndAlso f.Visible AndAlso onDialog IsNot Nothing Then
+                onDialog(f)
             End If
         Next
     End Sub
