@@ -62,6 +62,7 @@ Public Class RadioTests
         End With
         Main.ComboBox静噪等级.SelectedIndex = 2
         Main.TextBox开机显示1.Text = "ABC123"
+        Main.TextBox差频值.Text = "000.60000"
     End Sub
 
     ''' <summary>
@@ -84,6 +85,7 @@ Public Class RadioTests
                      End With
                      Assert.Equal(2, Main.ComboBox静噪等级.SelectedIndex)
                      Assert.Equal("ABC123", Main.TextBox开机显示1.Text)
+                     Assert.Equal("000.60000", Main.TextBox差频值.Text)
                  End Sub)
     End Sub
 

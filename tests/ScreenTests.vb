@@ -78,6 +78,32 @@ Public Class ScreenTests
     End Sub
 
     ''' <summary>
+    ''' Job 4's rules: a typed DCS code joins both tone lists and the encode cell follows the
+    ''' decode; the alias takes only the radio's characters, with one message an edit.
+    ''' </summary>
+    <Fact>
+    Sub EnterChannel_TypedToneAndAliasKeys()
+        Run(Sub()
+                Main.新建NToolStripMenuItem.PerformClick()
+                Dim Pressed = "Ab#,".Select(Function(k) New KeyPressEventArgs(k)).ToList()
+                Enter(6, 0, "438.5")
+                Enter(6, 2, "D023N")
+                With Main.DataGridView1
+                    Assert.Equal("D023N", .Item(2, 6).Value)
+                    Assert.Equal("D023N", .Item(3, 6).Value)
+                    Assert.True(Main.Column亚音频编码.Items.Contains("D023N"))
+
+                    .CurrentCell = .Item("Column信道别名", 6)
+                    .BeginEdit(True)
+                    Pressed.ForEach(Sub(k) Raise(.EditingControl, "KeyPress", k))
+                    .CancelEdit()
+                End With
+                Assert.Equal({False, True, False, True}, Pressed.Select(Function(k) k.Handled).ToArray())
+                Assert.Single(Messages)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Job 5: the VFO keeps the offset direction and value in step with TX.
     ''' </summary>
     <Fact>
