@@ -161,9 +161,7 @@ Partial Public Class Form1
             Case C_UART_COM_WRITEDATA
                 写频提示框.ProgressBar写频.Maximum = (UBound(RSR232_Block_TAB) + 1) * C_UART_RWDATALength
         End Select
-        JianDouValue = 0
-        DataTAB_Index = 0
-        Rsr232ReceivedBuffe_Index = 0
+        ' UART_Send_COM_START resets the block counters, here and on each retry.
         COM_Count = 0
         F_RSR232_End = False
         RSR232Com = Com
