@@ -434,6 +434,7 @@ Partial Public Class Form1
             editingTextBox = CType(e.Control, DataGridViewTextBoxEditingControl)
             editingTextBox = CType(e.Control, DataGridViewTextBoxEditingControl)
 
+            RemoveHandler editingTextBox.KeyPress, AddressOf Cells_KeyPress
             AddHandler editingTextBox.KeyPress, AddressOf Cells_KeyPress
         ElseIf DataGridView1.CurrentCell.ColumnIndex = 2 Or DataGridView1.CurrentCell.ColumnIndex = 3 Then
             EditCellComboBox = New DataGridViewComboBoxEditingControl
@@ -445,6 +446,7 @@ Partial Public Class Form1
             EditCellComboBox.DropDownStyle = ComboBoxStyle.DropDown
             EditCellComboBox.MaxLength = 5
             EditCellComboBox.AutoCompleteCustomSource.Clear()
+            RemoveHandler EditCellComboBox.KeyPress, AddressOf Cells_KeyPress
             AddHandler EditCellComboBox.KeyPress, AddressOf Cells_KeyPress
         ElseIf DataGridView1.CurrentCell.ColumnIndex = CHNameColumnIndex Then
             Dim Partneditingtextbox As DataGridViewTextBoxEditingControl = New DataGridViewTextBoxEditingControl
@@ -453,19 +455,21 @@ Partial Public Class Form1
             Partneditingtextbox.CharacterCasing = CharacterCasing.Upper
             ' Reset so the invalid-character message appears once per edit of the alias cell.
             F_KeyPress = False
+            RemoveHandler Partneditingtextbox.KeyPress, AddressOf Cells_KeyPress
             AddHandler Partneditingtextbox.KeyPress, AddressOf Cells_KeyPress
         End If
     End Sub
 
     ''' <summary>
-    ''' Filters keys by the current column. The alias allows digits, capitals and . + - * / # ?. The
+    ''' Filters keys by the current column. The alias allows digits, letters (its editor turns them
+    ''' to capitals after this check) and . + - * / # ?. The
     ''' frequency columns allow digits, the point and backspace. Columns 2 and 3 also allow D, N and
     ''' I.
     ''' </summary>
     Private Sub Cells_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
         If DataGridView1.CurrentCell.ColumnIndex = CHNameColumnIndex Then
-            If e.KeyChar = ControlChars.Back Or Char.IsDigit(e.KeyChar) Or Char.IsUpper(e.KeyChar) Or e.KeyChar = "." Or e.KeyChar = "+" Or e.KeyChar = "-" Or e.KeyChar = "*" Or e.KeyChar = "/" Or e.KeyChar = "#" Or e.KeyChar = "?" Then
+            If e.KeyChar = ControlChars.Back Or Char.IsDigit(e.KeyChar) Or Char.IsUpper(Char.ToUpper(e.KeyChar)) Or e.KeyChar = "." Or e.KeyChar = "+" Or e.KeyChar = "-" Or e.KeyChar = "*" Or e.KeyChar = "/" Or e.KeyChar = "#" Or e.KeyChar = "?" Then
                 e.Handled = False
                 Exit Sub
             Else
@@ -571,13 +575,13 @@ Partial Public Class Form1
         Dim Index As Integer
 
 
-        Index = COMToolStripMenuItem.ComboBox.SelectedIndex
         COMToolStripMenuItem.ComboBox.Items.Clear()
         Call GetSerialPortNames()
 
-        ' If the current text is no longer among the ports, the selection falls back to the first
-        ' entry, which always exists.
-        If COMToolStripMenuItem.ComboBox.FindString(COMToolStripMenuItem.ComboBox.Text) = -1 Then
+        ' The current text keeps its selection at its place in the refreshed list. If it is no
+        ' longer among the ports, the selection falls back to the first entry, which always exists.
+        Index = COMToolStripMenuItem.ComboBox.FindStringExact(COMToolStripMenuItem.ComboBox.Text)
+        If Index = -1 Then
             COMToolStripMenuItem.ComboBox.SelectedIndex = 0
         Else
             COMToolStripMenuItem.ComboBox.SelectedIndex = Index
@@ -626,6 +630,7 @@ Partial Public Class Form1
         '下面的语句绘制当前行的行首标头 
         'Row Header control 
         e.Graphics.DrawString(RowNum, DataGridView1.DefaultCellStyle.Font, HeadBrush, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 5)
+        HeadBrush.Dispose()
     End Sub
     'Reading MenuItem
     Private Sub 读频RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读频RToolStripMenuItem.Click

@@ -16,6 +16,8 @@ Partial Public Class Form1
             Temp_TAB(i) = Channel_Data_Byte(Address + i)
         Next
         If (G_FGet_Freq) Then
+            ' SFT_Freq_Write stores the most significant byte first; BitConverter reads it last.
+            Array.Reverse(Temp_TAB)
             tempValue = BitConverter.ToUInt32(Temp_TAB, 0)
         Else
             ' Bytes are BCD, most significant digits in byte 0, as SFT_Freq_Write stores them; the
@@ -192,7 +194,9 @@ Partial Public Class Form1
         Dim freq As UInteger
         Dim Temp_TAB(1) As Byte
         If IsNumeric(Temp_string) Then
-            ' The text must have exactly one decimal digit: "100.0" gives 1000 and "88.5" gives
+            ' A whole number, as a tone may be typed ("67"), is first given its one decimal digit.
+            Temp_string = String.Format("{0:###.0}", CDbl(StringConvertToDouble(Temp_string)))
+            ' The text then has exactly one decimal digit: "100.0" gives 1000 and "88.5" gives
             ' 885.
             If Temp_string.Length = 5 Then
                 freq = Temp_string.ToString.Substring(0, 3) + Temp_string.ToString.Substring(4, 1)
@@ -356,6 +360,10 @@ Partial Public Class Form1
                         i = i + 1
                 End Select
                 j = j + 1
+            ElseIf InStr("-_.", TEMP_String(i)) = 0 Then
+                ' Any other character is passed over, so the read index always moves on.
+                i = i + 1
+                Continue While
             End If
             Temp_TAB(j) = TONEDelay
             ' With TONEDelay 20, "-" makes 40, "_" makes 10 and "." makes 30.

@@ -61,7 +61,12 @@ Partial Public Class Form1
                     RSR232Time = 300
                     '-------------------------------------------------------------------------
                     '重新打开串行端口
-                    SerialPort1.Open()
+                    ' As in RSR232_Start, a port that will not open waits out its timeout like one
+                    ' that does not answer.
+                    Try
+                        SerialPort1.Open()
+                    Catch ex As Exception
+                    End Try
                     '-------------------------------------------------------------------------
                     '准备发送起始程序
                     UART_Send_COM_START()
@@ -801,11 +806,20 @@ Partial Public Class Form1
             Case 0 '=
             Case 2 '-
                 SFTFreq = StringConvertToDouble(TextBox接收频率.Text) - SFTFreq
+                SFTFreq = Freq_Change_Value(SFTFreq, MaxFreq, MinFreq)
                 TextBox发射频率.Text = String.Format("{0:000.00000}", SFTFreq)
             Case 1 '+
                 SFTFreq = StringConvertToDouble(TextBox接收频率.Text) + SFTFreq
+                SFTFreq = Freq_Change_Value(SFTFreq, MaxFreq, MinFreq)
                 TextBox发射频率.Text = String.Format("{0:000.00000}", SFTFreq)
         End Select
+        ' As in ComboBox差频方向_LostFocus, a transmit frequency outside the range (0) drops the
+        ' channel back to simplex.
+        If ComboBox差频方向.SelectedIndex <> 0 And 0 = SFTFreq Then
+            TextBox发射频率.Text = TextBox接收频率.Text
+            TextBox差频值.Text = String.Format("{0:000.00000}", 0.0)
+            ComboBox差频方向.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub TextBoxPTTID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxPTTID.KeyPress

@@ -172,18 +172,18 @@ Partial Public Class Form1
         ' holds values from its list. Adding it to both columns lets the same tone be chosen in
         ' either.
         If DataGridView1.CurrentCell.ColumnIndex = 2 Then
-            If Me.Column亚音频解码.Items.Contains(e.FormattedValue) = False Then
+            If Me.Column亚音频解码.Items.Contains(Tmp) = False Then
                 Me.Column亚音频解码.Items.Add(Tmp)
                 DataGridView1.Item("Column亚音频解码", rw).Value = Tmp
-                If Me.Column亚音频编码.Items.Contains(e.FormattedValue) = False Then Me.Column亚音频编码.Items.Add(Tmp)
+                If Me.Column亚音频编码.Items.Contains(Tmp) = False Then Me.Column亚音频编码.Items.Add(Tmp)
             End If
 
         End If
         If DataGridView1.CurrentCell.ColumnIndex = 3 Then
-            If Me.Column亚音频编码.Items.Contains(e.FormattedValue) = False Then
+            If Me.Column亚音频编码.Items.Contains(Tmp) = False Then
                 Me.Column亚音频编码.Items.Add(Tmp)
                 DataGridView1.Item("Column亚音频编码", rw).Value = Tmp
-                If Me.Column亚音频解码.Items.Contains(e.FormattedValue) = False Then Me.Column亚音频解码.Items.Add(Tmp)
+                If Me.Column亚音频解码.Items.Contains(Tmp) = False Then Me.Column亚音频解码.Items.Add(Tmp)
             End If
 
         End If

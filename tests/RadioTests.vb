@@ -176,16 +176,22 @@ Public Class RadioTests
     End Sub
 
     ''' <summary>
-    ''' Job 14: with no answer the next port is tried; with none answering the transfer stops
-    ''' with its message.
+    ''' Job 14: a refreshed list keeps the chosen port; with no answer, or a port that will not
+    ''' open, the next port is tried; with none answering the transfer stops with its message.
     ''' </summary>
     <Fact>
     Sub NoAnswer_TriesTheNextPortThenGivesUp()
         Transfer(Sub()
+                     UsePorts({"/dev/ttyGONE"}.Concat(IO.Ports.SerialPort.GetPortNames()).ToArray())
+                     Main.COMToolStripMenuItem.SelectedItem = "/dev/ttyUSB0"
+                     Main.COMToolStripMenuItem.PerformClick()
+                     Assert.Equal("/dev/ttyUSB0", Main.COMToolStripMenuItem.SelectedItem)
+                     Assert.Equal(Main.COMToolStripMenuItem.SelectedIndex, CInt(COM_SelectIndex))
+
                      TwoChannels()
                      File.WriteAllBytes(Image, Built())
                      Main.新建NToolStripMenuItem.PerformClick()
-                     UsePorts("/dev/ttyUSB1", "/dev/ttyUSB0")
+                     UsePorts("/dev/ttyUSB1", "/dev/ttyGONE", "/dev/ttyUSB0")
                      Main.读频RToolStripMenuItem.PerformClick()
                      Assert.Equal("/dev/ttyUSB0", Main.ToolStripStatusLabel端口.Text)
                      Assert.Equal("145.01250", Main.DataGridView1.Item(0, 0).Value)

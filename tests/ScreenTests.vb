@@ -79,7 +79,8 @@ Public Class ScreenTests
 
     ''' <summary>
     ''' Job 4's rules: a typed DCS code joins both tone lists and the encode cell follows the
-    ''' decode; the alias takes only the radio's characters, with one message an edit.
+    ''' decode; a typed whole-number tone goes into the image; the alias takes only the radio's
+    ''' characters, letters in either case, with one message an edit.
     ''' </summary>
     <Fact>
     Sub EnterChannel_TypedToneAndAliasKeys()
@@ -92,19 +93,23 @@ Public Class ScreenTests
                     Assert.Equal("D023N", .Item(2, 6).Value)
                     Assert.Equal("D023N", .Item(3, 6).Value)
                     Assert.True(Main.Column亚音频编码.Items.Contains("D023N"))
+                    Enter(6, 3, "67")
+                    Main.Channel_Data_Write()
+                    Assert.Equal({&H6, &H70}, Channel_Data_Byte.Skip(3392 + 6 * 16 + 10).Take(2).ToArray())
 
                     .CurrentCell = .Item("Column信道别名", 6)
                     .BeginEdit(True)
                     Pressed.ForEach(Sub(k) Raise(.EditingControl, "KeyPress", k))
                     .CancelEdit()
                 End With
-                Assert.Equal({False, True, False, True}, Pressed.Select(Function(k) k.Handled).ToArray())
+                Assert.Equal({False, False, False, True}, Pressed.Select(Function(k) k.Handled).ToArray())
                 Assert.Single(Messages)
             End Sub)
     End Sub
 
     ''' <summary>
-    ''' Job 5: the VFO keeps the offset direction and value in step with TX.
+    ''' Job 5: the VFO keeps the offset direction and value in step with TX; an offset that takes
+    ''' TX out of range drops back to simplex.
     ''' </summary>
     <Fact>
     Sub VfoOffset_PlusMovesTransmit()
@@ -119,6 +124,13 @@ Public Class ScreenTests
                 Main.ComboBox差频方向.SelectedIndex = 1
                 Raise(Main.ComboBox差频方向, "LostFocus")
                 Assert.Equal("145.60000", Main.TextBox发射频率.Text)
+
+                Main.ComboBox差频方向.SelectedIndex = 2
+                Main.TextBox差频值.Text = "100"
+                Raise(Main.TextBox差频值, "LostFocus")
+                Assert.Equal("145.00000", Main.TextBox发射频率.Text)
+                Assert.Equal("000.00000", Main.TextBox差频值.Text)
+                Assert.Equal(0, Main.ComboBox差频方向.SelectedIndex)
             End Sub)
     End Sub
 
