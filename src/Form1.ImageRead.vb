@@ -27,33 +27,33 @@ Partial Public Class Form1
             '基本设置
             If (F_ReadParrword = False) Then
                 '接收发射频率
-                TextBox接收频率.Text = Channel_Freq(2 * 1688)
+                TextBox接收频率.Text = Channel_Freq(C_FRAddress)
                 ' The first item of each tone list is passed in with the buffer offset.
-                TextBox发射频率.Text = Channel_Freq(2 * 1690)
-                ComboBox亚音频解码.Text = CTCSS_DCS_Freq(2 * 1692, ComboBox亚音频解码.Items.Item(0))
+                TextBox发射频率.Text = Channel_Freq(C_FRAddress + 4)
+                ComboBox亚音频解码.Text = CTCSS_DCS_Freq(C_FRAddress + 8, ComboBox亚音频解码.Items.Item(0))
 
-                ComboBox亚音频编码.Text = CTCSS_DCS_Freq(2 * 1693, ComboBox亚音频编码.Items.Item(0))
+                ComboBox亚音频编码.Text = CTCSS_DCS_Freq(C_FRAddress + 10, ComboBox亚音频编码.Items.Item(0))
                 ' The shared settings use the same bit layout as a channel's flag bytes at +12 and
                 ' +13.
-                ComboBox繁忙禁发.SelectedIndex = Channel_Data_Byte(2 * 1694) And (Bit0 Or Bit1)
-                ComboBox宽窄带.SelectedIndex = (Channel_Data_Byte(2 * 1694) And Bit2) >> 2
-                ComboBoxCompanding.SelectedIndex = (Channel_Data_Byte(2 * 1694) And Bit3) >> 3
-                ComboBox扫描添加.SelectedIndex = (Channel_Data_Byte(2 * 1694) And Bit4) >> 4
-                ComboBox发射功率.SelectedIndex = (Channel_Data_Byte(2 * 1694) And Bit5) >> 5
-                ComboBoxSCR.SelectedIndex = (Channel_Data_Byte(2 * 1694) And Bit6) >> 6
-                ComboBoxDTMF.SelectedIndex = (Channel_Data_Byte(2 * 1694) And Bit7) >> 7
-                ComboBox倒频.SelectedIndex = (Channel_Data_Byte(2 * 1694 + 1) And Bit5) >> 5
-                ComboBox耳语.SelectedIndex = (Channel_Data_Byte(2 * 1694 + 1) And Bit6) >> 6
+                ComboBox繁忙禁发.SelectedIndex = Channel_Data_Byte(C_FRAddress + 12) And (Bit0 Or Bit1)
+                ComboBox宽窄带.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 12) And Bit2) >> 2
+                ComboBoxCompanding.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 12) And Bit3) >> 3
+                ComboBox扫描添加.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 12) And Bit4) >> 4
+                ComboBox发射功率.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 12) And Bit5) >> 5
+                ComboBoxSCR.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 12) And Bit6) >> 6
+                ComboBoxDTMF.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 12) And Bit7) >> 7
+                ComboBox倒频.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 13) And Bit5) >> 5
+                ComboBox耳语.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 13) And Bit6) >> 6
                 ' Bits 3 and 4 shifted down give 0 to 3, so this box needs four items.
-                ComboBox差频方向.SelectedIndex = (Channel_Data_Byte(2 * 1694 + 1) And (Bit4 Or Bit3)) >> 3
-                ' The offset value is read from byte 3256, apart from the frequency pair.
-                TextBox差频值.Text = SFT_Freq(2 * 1628)
+                ComboBox差频方向.SelectedIndex = (Channel_Data_Byte(C_FRAddress + 13) And (Bit4 Or Bit3)) >> 3
+                ' The offset value is read from C_OFFSETAddress, apart from the frequency pair.
+                TextBox差频值.Text = SFT_Freq(C_OFFSETAddress)
 
                 '通道处理
                 For LoopA = 0 To CHSUM - 1
                     '显示实际数据
-                    DataGridView1.Item("Column接收频率", LoopA).Value = Channel_Freq(LoopA * 16 + 2 * 1696)
-                    DataGridView1.Item("Column发射频率", LoopA).Value = Channel_Freq(LoopA * 16 + 2 * 1696 + 2 * 2)
+                    DataGridView1.Item("Column接收频率", LoopA).Value = Channel_Freq(LoopA * 16 + C_CHAddress)
+                    DataGridView1.Item("Column发射频率", LoopA).Value = Channel_Freq(LoopA * 16 + C_CHAddress + 2 * 2)
                     F_None = False
                     ' An empty receive frequency marks the channel as blank, whatever the other
                     ' bytes hold.
@@ -63,7 +63,7 @@ Partial Public Class Form1
 
                     ' A false result here also blanks the channel, even when the frequency is
                     ' present.
-                    If (CHStatus_Read(LoopA, 2 * 1648)) Then '说有状态数据读出有效
+                    If (CHStatus_Read(LoopA, C_CHSaveTabAddress)) Then '说有状态数据读出有效
                     Else
                         F_None = True
                     End If
@@ -74,34 +74,34 @@ Partial Public Class Form1
                         ' A combo box cell whose value is not in its column's Items raises a
                         ' DataGridView data error. Unseen tone strings are added to the column
                         ' first so the assignment below is accepted.
-                        If Not (Column亚音频解码.Items.Contains(CTCSS_DCS_Freq(LoopA * 16 + 2 * 1696 + 2 * 4, Column亚音频解码.Items.Item(0)))) Then
-                            Column亚音频解码.Items.Add(CTCSS_DCS_Freq(LoopA * 16 + 2 * 1696 + 2 * 4, Column亚音频解码.Items.Item(0)))
+                        If Not (Column亚音频解码.Items.Contains(CTCSS_DCS_Freq(LoopA * 16 + C_CHAddress + 2 * 4, Column亚音频解码.Items.Item(0)))) Then
+                            Column亚音频解码.Items.Add(CTCSS_DCS_Freq(LoopA * 16 + C_CHAddress + 2 * 4, Column亚音频解码.Items.Item(0)))
                         End If
-                        DataGridView1.Item("Column亚音频解码", LoopA).Value = CTCSS_DCS_Freq(LoopA * 16 + 2 * 1696 + 2 * 4, Column亚音频解码.Items.Item(0))
+                        DataGridView1.Item("Column亚音频解码", LoopA).Value = CTCSS_DCS_Freq(LoopA * 16 + C_CHAddress + 2 * 4, Column亚音频解码.Items.Item(0))
 
-                        If Not (Column亚音频编码.Items.Contains(CTCSS_DCS_Freq(LoopA * 16 + 2 * 1696 + 2 * 5, Column亚音频编码.Items.Item(0)))) Then
-                            Column亚音频编码.Items.Add(CTCSS_DCS_Freq(LoopA * 16 + 2 * 1696 + 2 * 5, Column亚音频编码.Items.Item(0)))
+                        If Not (Column亚音频编码.Items.Contains(CTCSS_DCS_Freq(LoopA * 16 + C_CHAddress + 2 * 5, Column亚音频编码.Items.Item(0)))) Then
+                            Column亚音频编码.Items.Add(CTCSS_DCS_Freq(LoopA * 16 + C_CHAddress + 2 * 5, Column亚音频编码.Items.Item(0)))
                         End If
-                        DataGridView1.Item("Column亚音频编码", LoopA).Value = CTCSS_DCS_Freq(LoopA * 16 + 2 * 1696 + 2 * 5, Column亚音频编码.Items.Item(0))
+                        DataGridView1.Item("Column亚音频编码", LoopA).Value = CTCSS_DCS_Freq(LoopA * 16 + C_CHAddress + 2 * 5, Column亚音频编码.Items.Item(0))
 
 
                         ' Each bit field indexes the column's Items directly. The two-bit field at
                         ' bits 0 and 1 can be 0 to 3, so that column needs four items or Item
                         ' throws.
-                        DataGridView1.Item("Column繁忙禁发", LoopA).Value = Column繁忙禁发.Items.Item(Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2) And (Bit0 Or Bit1))
-                        DataGridView1.Item("Column宽窄带", LoopA).Value = Column宽窄带.Items.Item((Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2) And Bit2) >> 2)
-                        DataGridView1.Item("Column压扩", LoopA).Value = Column压扩.Items.Item((Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2) And Bit3) >> 3)
-                        DataGridView1.Item("Column扫描添加", LoopA).Value = Column扫描添加.Items.Item((Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2) And Bit4) >> 4)
-                        DataGridView1.Item("Column发射功率", LoopA).Value = Column发射功率.Items.Item((Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2) And Bit5) >> 5)
-                        DataGridView1.Item("Column扰频", LoopA).Value = Column扰频.Items.Item((Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2) And Bit6) >> 6)
-                        DataGridView1.Item("ColumnDTMF", LoopA).Value = ColumnDTMF.Items.Item((Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2) And Bit7) >> 7)
-                        DataGridView1.Item("Column倒频", LoopA).Value = Column倒频.Items.Item((Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2 + 1) And Bit5) >> 5)
-                        DataGridView1.Item("Column耳语", LoopA).Value = Column耳语.Items.Item((Channel_Data_Byte(LoopA * 16 + 2 * 1696 + 6 * 2 + 1) And Bit6) >> 6)
+                        DataGridView1.Item("Column繁忙禁发", LoopA).Value = Column繁忙禁发.Items.Item(Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2) And (Bit0 Or Bit1))
+                        DataGridView1.Item("Column宽窄带", LoopA).Value = Column宽窄带.Items.Item((Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2) And Bit2) >> 2)
+                        DataGridView1.Item("Column压扩", LoopA).Value = Column压扩.Items.Item((Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2) And Bit3) >> 3)
+                        DataGridView1.Item("Column扫描添加", LoopA).Value = Column扫描添加.Items.Item((Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2) And Bit4) >> 4)
+                        DataGridView1.Item("Column发射功率", LoopA).Value = Column发射功率.Items.Item((Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2) And Bit5) >> 5)
+                        DataGridView1.Item("Column扰频", LoopA).Value = Column扰频.Items.Item((Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2) And Bit6) >> 6)
+                        DataGridView1.Item("ColumnDTMF", LoopA).Value = ColumnDTMF.Items.Item((Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2) And Bit7) >> 7)
+                        DataGridView1.Item("Column倒频", LoopA).Value = Column倒频.Items.Item((Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2 + 1) And Bit5) >> 5)
+                        DataGridView1.Item("Column耳语", LoopA).Value = Column耳语.Items.Item((Channel_Data_Byte(LoopA * 16 + C_CHAddress + 6 * 2 + 1) And Bit6) >> 6)
 
 
-                        ' Names take 8 bytes per channel from byte 6592, separate from the 16-byte
-                        ' channel records.
-                        DataGridView1.Item("Column信道别名", LoopA).Value = Channel_Name(LoopA * 8 + 2 * 3296)
+                        ' Names take 8 bytes per channel from C_CHNameAddress, separate from the
+                        ' 16-byte channel records.
+                        DataGridView1.Item("Column信道别名", LoopA).Value = Channel_Name(LoopA * 8 + C_CHNameAddress)
 
                     End If
 
@@ -214,7 +214,7 @@ Partial Public Class Form1
             Else
 
                 '密码显示
-                LoopC = 2 * 86
+                LoopC = C_ParrwordAddress
                 ' Only the first three bytes are copied from byte 172. The other five stay zero
                 ' and decode as NUL characters.
                 Dim TempByteN(7) As Byte

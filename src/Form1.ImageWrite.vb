@@ -32,7 +32,7 @@ Partial Public Class Form1
         Dim Channel_Num As Integer = 0
 
         '-----------配置镜像设置---------------
-        For Channel_Num = 0 To 8200 Step 1
+        For Channel_Num = 0 To C_DataTABSum Step 1
             ' Every byte the steps below leave alone keeps 0xFF, and several blocks rely on this
             ' as padding: model name, squelch tables, menu names. This fill must come first.
             Channel_Data_Byte(Channel_Num) = &HFF
@@ -40,38 +40,38 @@ Partial Public Class Form1
 
         '-----------基本设置---------------
 
-        Channel_Freq_Write(3376, TextBox接收频率.Text)                          '接收中心频率
-        ' The base settings use the same layout as a channel record, in the 16 bytes just before
-        ' record 0 at 3392. Frequencies sit at +0 and +4, tones at +8 and +10, flags at +12 and
-        ' +13.
-        Channel_Freq_Write(3380, TextBox发射频率.Text)                          '发射中心频率
+        Channel_Freq_Write(C_FRAddress, TextBox接收频率.Text)                          '接收中心频率
+        ' The base settings use the same layout as a channel record, in the 16 bytes at C_FRAddress
+        ' just before record 0 at C_CHAddress. Frequencies sit at +0 and +4, tones at +8 and +10,
+        ' flags at +12 and +13.
+        Channel_Freq_Write(C_FRAddress + 4, TextBox发射频率.Text)                          '发射中心频率
 
-        CTCSS_DCS_Freq_Write(3384, ComboBox亚音频解码.Text)                    '亚音频解码
-        CTCSS_DCS_Freq_Write(3386, ComboBox亚音频编码.Text)                    '亚音频编码
+        CTCSS_DCS_Freq_Write(C_FRAddress + 8, ComboBox亚音频解码.Text)                    '亚音频解码
+        CTCSS_DCS_Freq_Write(C_FRAddress + 10, ComboBox亚音频编码.Text)                    '亚音频编码
 
         ' Flags are packed by addition: busy lock in bits 0-1, bandwidth bit 2, companding 3, scan
         ' add 4, power 5, scrambler 6, DTMF 7. Each index must fit its field or it carries into
         ' the next one.
-        Channel_Data_Byte(3388) = CByte(ComboBox繁忙禁发.SelectedIndex)                '繁忙禁发
-        Channel_Data_Byte(3388) += ComboBox宽窄带.SelectedIndex << 2           '带宽
-        Channel_Data_Byte(3388) += ComboBoxCompanding.SelectedIndex << 3           '压扩
-        Channel_Data_Byte(3388) += ComboBox扫描添加.SelectedIndex << 4          '扫描添加
-        Channel_Data_Byte(3388) += ComboBox发射功率.SelectedIndex << 5         '发射功率
+        Channel_Data_Byte(C_FRAddress + 12) = CByte(ComboBox繁忙禁发.SelectedIndex)                '繁忙禁发
+        Channel_Data_Byte(C_FRAddress + 12) += ComboBox宽窄带.SelectedIndex << 2           '带宽
+        Channel_Data_Byte(C_FRAddress + 12) += ComboBoxCompanding.SelectedIndex << 3           '压扩
+        Channel_Data_Byte(C_FRAddress + 12) += ComboBox扫描添加.SelectedIndex << 4          '扫描添加
+        Channel_Data_Byte(C_FRAddress + 12) += ComboBox发射功率.SelectedIndex << 5         '发射功率
 
-        Channel_Data_Byte(3388) += ComboBoxSCR.SelectedIndex << 6               '扰频
-        Channel_Data_Byte(3388) += ComboBoxDTMF.SelectedIndex << 7             'DTMF
-        ' Byte 3389 holds offset direction in bits 3-4, inversion in bit 5 and whisper in bit 6.
+        Channel_Data_Byte(C_FRAddress + 12) += ComboBoxSCR.SelectedIndex << 6               '扰频
+        Channel_Data_Byte(C_FRAddress + 12) += ComboBoxDTMF.SelectedIndex << 7             'DTMF
+        ' Byte C_FRAddress + 13 holds offset direction in bits 3-4, inversion in bit 5 and whisper in bit 6.
         ' Bits 0-2 and 7 stay 0.
-        Channel_Data_Byte(3389) = ComboBox倒频.SelectedIndex << 5             '信号倒置
-        Channel_Data_Byte(3389) += ComboBox耳语.SelectedIndex << 6  '耳语
-        Channel_Data_Byte(3389) += ComboBox差频方向.SelectedIndex << 3
-        SFT_Freq_Write(&HCB8, TextBox差频值.Text)                           '差频值设置
+        Channel_Data_Byte(C_FRAddress + 13) = ComboBox倒频.SelectedIndex << 5             '信号倒置
+        Channel_Data_Byte(C_FRAddress + 13) += ComboBox耳语.SelectedIndex << 6  '耳语
+        Channel_Data_Byte(C_FRAddress + 13) += ComboBox差频方向.SelectedIndex << 3
+        SFT_Freq_Write(C_OFFSETAddress, TextBox差频值.Text)                           '差频值设置
 
         '-----------信道设置---------------
         For Channel_Num = 0 To (CHSUM - 1) Step 1
 
-            ' Record n is 16 bytes at 3392 + n*16, and its name is 8 bytes at 6592 + n*8. With
-            ' CHSUM = 200 the records end exactly at 6592 and the names at 8192, inside the 8201
+            ' Record n is 16 bytes at C_CHAddress + n*16, and its name is 8 bytes at C_CHNameAddress
+            ' + n*8. With CHSUM = 199 the records end at 6576 and the names at 8184, inside the 8201
             ' bytes filled at the start. CHSUM is also stored in one byte at &H751.
             F_None = False
 
@@ -88,32 +88,33 @@ Partial Public Class Form1
                     Channel_Data_Byte(Channel_Num * 16 + j) = &HFF
                 Next
 
-                ' An empty channel is cleared from both status tables, &HCE0 and &HD00.
-                CHStatus_Write(Channel_Num, "删除", &HCE0)
-                CHStatus_Write(Channel_Num, "删除", &HD00)
+                ' An empty channel is cleared from both status tables, C_CHSaveTabAddress and
+                ' C_CHScanAddTabAddress.
+                CHStatus_Write(Channel_Num, "删除", C_CHSaveTabAddress)
+                CHStatus_Write(Channel_Num, "删除", C_CHScanAddTabAddress)
             Else
                 '-----------写基本信道设置---------------
-                Channel_Freq_Write(Channel_Num * 16 + 3392 + 0, DataGridView1.Item("Column接收频率", Channel_Num).Value)                          '接收中心频率
-                Channel_Freq_Write(Channel_Num * 16 + 3392 + 4, DataGridView1.Item("Column发射频率", Channel_Num).Value)                          '发射中心频率
+                Channel_Freq_Write(Channel_Num * 16 + C_CHAddress + 0, DataGridView1.Item("Column接收频率", Channel_Num).Value)                          '接收中心频率
+                Channel_Freq_Write(Channel_Num * 16 + C_CHAddress + 4, DataGridView1.Item("Column发射频率", Channel_Num).Value)                          '发射中心频率
 
-                CTCSS_DCS_Freq_Write(Channel_Num * 16 + 3392 + 8, DataGridView1.Item("Column亚音频解码", Channel_Num).Value)                    '亚音频解码
-                CTCSS_DCS_Freq_Write(Channel_Num * 16 + 3392 + 10, DataGridView1.Item("Column亚音频编码", Channel_Num).Value)                    '亚音频编码
+                CTCSS_DCS_Freq_Write(Channel_Num * 16 + C_CHAddress + 8, DataGridView1.Item("Column亚音频解码", Channel_Num).Value)                    '亚音频解码
+                CTCSS_DCS_Freq_Write(Channel_Num * 16 + C_CHAddress + 10, DataGridView1.Item("Column亚音频编码", Channel_Num).Value)                    '亚音频编码
 
-                ' Same bit layout as byte 3388 above. Each cell must hold one of its column's
+                ' Same bit layout as byte C_FRAddress + 12 above. Each cell must hold one of its column's
                 ' items, because Items.IndexOf gives -1 otherwise.
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 12) = Column繁忙禁发.Items.IndexOf(DataGridView1.Item("Column繁忙禁发", Channel_Num).Value)                '繁忙禁发
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 12) += Column宽窄带.Items.IndexOf(DataGridView1.Item("Column宽窄带", Channel_Num).Value) << 2           '带宽
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 12) += Column压扩.Items.IndexOf(DataGridView1.Item("Column压扩", Channel_Num).Value) << 3           '压扩
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 12) += Column扫描添加.Items.IndexOf(DataGridView1.Item("Column扫描添加", Channel_Num).Value) << 4          '扫描添加
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 12) += Column发射功率.Items.IndexOf(DataGridView1.Item("Column发射功率", Channel_Num).Value) << 5         '发射功率
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) = Column繁忙禁发.Items.IndexOf(DataGridView1.Item("Column繁忙禁发", Channel_Num).Value)                '繁忙禁发
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) += Column宽窄带.Items.IndexOf(DataGridView1.Item("Column宽窄带", Channel_Num).Value) << 2           '带宽
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) += Column压扩.Items.IndexOf(DataGridView1.Item("Column压扩", Channel_Num).Value) << 3           '压扩
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) += Column扫描添加.Items.IndexOf(DataGridView1.Item("Column扫描添加", Channel_Num).Value) << 4          '扫描添加
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) += Column发射功率.Items.IndexOf(DataGridView1.Item("Column发射功率", Channel_Num).Value) << 5         '发射功率
 
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 12) += Column扰频.Items.IndexOf(DataGridView1.Item("Column扰频", Channel_Num).Value) << 6               '扰频
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 12) += ColumnDTMF.Items.IndexOf(DataGridView1.Item("ColumnDTMF", Channel_Num).Value) << 7             'DTMF
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 13) = Column倒频.Items.IndexOf(DataGridView1.Item("Column倒频", Channel_Num).Value) << 5             '信号倒置
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 13) += Column耳语.Items.IndexOf(DataGridView1.Item("Column耳语", Channel_Num).Value) << 6  '耳语
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) += Column扰频.Items.IndexOf(DataGridView1.Item("Column扰频", Channel_Num).Value) << 6               '扰频
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) += ColumnDTMF.Items.IndexOf(DataGridView1.Item("ColumnDTMF", Channel_Num).Value) << 7             'DTMF
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 13) = Column倒频.Items.IndexOf(DataGridView1.Item("Column倒频", Channel_Num).Value) << 5             '信号倒置
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 13) += Column耳语.Items.IndexOf(DataGridView1.Item("Column耳语", Channel_Num).Value) << 6  '耳语
                 ' The offset direction is worked out from the row's receive and transmit
                 ' frequencies rather than read from a column.
-                Channel_Data_Byte(Channel_Num * 16 + 3392 + 13) += Get_SFT_Flag(DataGridView1.Item("Column接收频率", Channel_Num).Value, DataGridView1.Item("Column发射频率", Channel_Num).Value) << 3 '差频方向
+                Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 13) += Get_SFT_Flag(DataGridView1.Item("Column接收频率", Channel_Num).Value, DataGridView1.Item("Column发射频率", Channel_Num).Value) << 3 '差频方向
 
                 '信道名称
                 Try
@@ -130,21 +131,21 @@ Partial Public Class Form1
                 ' in the code page can be split at the end.
                 For j = 0 To 7 Step 1
                     If j > i Then
-                        Channel_Data_Byte(Channel_Num * 8 + j + 6592) = &HFF
+                        Channel_Data_Byte(Channel_Num * 8 + j + C_CHNameAddress) = &HFF
                     Else
 
-                        Channel_Data_Byte(Channel_Num * 8 + j + 6592) = GetASCIINum(Call_Name_Byte(j))
+                        Channel_Data_Byte(Channel_Num * 8 + j + C_CHNameAddress) = GetASCIINum(Call_Name_Byte(j))
                     End If
                 Next
 
-                ' A non-zero scan choice adds the channel to the table at &HD00. Every non-empty
-                ' channel is marked in &HCE0.
+                ' A non-zero scan choice adds the channel to the scan table at C_CHScanAddTabAddress.
+                ' Every non-empty channel is marked in C_CHSaveTabAddress.
                 If Column扫描添加.Items.IndexOf(DataGridView1.Item("Column扫描添加", Channel_Num).Value) <> 0 Then  '添加到扫描列表
-                    CHStatus_Write(Channel_Num, "添加", &HD00)
+                    CHStatus_Write(Channel_Num, "添加", C_CHScanAddTabAddress)
                 Else
-                    CHStatus_Write(Channel_Num, "删除", &HD00)
+                    CHStatus_Write(Channel_Num, "删除", C_CHScanAddTabAddress)
                 End If
-                CHStatus_Write(Channel_Num, "添加", &HCE0)
+                CHStatus_Write(Channel_Num, "添加", C_CHSaveTabAddress)
 
             End If
 

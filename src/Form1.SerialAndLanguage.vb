@@ -58,7 +58,7 @@ Partial Public Class Form1
                     SerialPort1.PortName = COMToolStripMenuItem.ComboBox.Text.ToString
                     '-------------------------------------------------------------------------
                     '自己用的定时器，重新计时，发送起始字符
-                    RSR232Time = 300
+                    RSR232Time = C_UART_TIMEOUT
                     '-------------------------------------------------------------------------
                     '重新打开串行端口
                     ' As in RSR232_Start, a port that will not open waits out its timeout like one
@@ -79,14 +79,13 @@ Partial Public Class Form1
                     Time_Count = 0
                 End If
             Else
-                ' &H52 is the read command and &H55 the write command, matching the dialog each
-                ' one updates. JianDouValue must stay within the progress bar's range or setting
-                ' Value throws. D4 pads it, e.g. 37 shows as "0037".
+                ' Each command updates its own dialog. JianDouValue must stay within the progress
+                ' bar's range or setting Value throws. D4 pads it, e.g. 37 shows as "0037".
                 Select Case RSR232Com
-                    Case &H52
+                    Case C_UART_COM_READDATA
                         读频提示框.ProgressBar读频.Value = JianDouValue
                         读频提示框.Label1.Text = "Byte:    " & String.Format("{0:D4}", JianDouValue)
-                    Case &H55
+                    Case C_UART_COM_WRITEDATA
                         写频提示框.ProgressBar写频.Value = JianDouValue
                         写频提示框.Label1.Text = "Byte:    " & String.Format("{0:D4}", JianDouValue)
                 End Select
@@ -97,14 +96,14 @@ Partial Public Class Form1
             Select Case RSR232Com
                 '-------------------------------------------------------------------------
                 '读写命令完成(除了读写条码)，F_RSR232_End=1
-                Case &H52
+                Case C_UART_COM_READDATA
                     ' The closing command is sent and the transfer shut down before the received
                     ' bytes are decoded into the grid. Writing has nothing to decode.
-                    RSR232_SendCom(0)
+                    RSR232_SendCom(C_UART_COM_NotChanged)
                     RSR232_OverTime_Exit()
                     Channel_Data_Read()
-                Case &H55
-                    RSR232_SendCom(1)
+                Case C_UART_COM_WRITEDATA
+                    RSR232_SendCom(C_UART_COM_Restart)
                     RSR232_OverTime_Exit()
             End Select
         End If

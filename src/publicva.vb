@@ -14,9 +14,6 @@ Module publicva
     Public Const C_UART_COM_NotChanged As Byte = 0
     Public Const C_UART_COM_TX As Byte = 2
     Public Const C_UART_COM_RX As Byte = 3
-    ''' <summary>
-    ''' RSR232ByteJS also starts at this same count of 16.
-    ''' </summary>
     Public Const C_UART_RWDATALength As Byte = 16
     Public Const C_UART_TIMEOUT As Integer = 300
     Public Const C_ParrwordAddress As Integer = &HAC '172
@@ -60,7 +57,7 @@ Module publicva
     Public DataTAB_Index As Integer = 0
     Public RSR232Page As Byte = 0
     Public RSR232Add As Byte = 0
-    Public RSR232ByteJS As Byte = 16
+    Public RSR232ByteJS As Byte = C_UART_RWDATALength
 
     Public Channel_Tabl As String = "Channel_Data"
     ''' <summary>
