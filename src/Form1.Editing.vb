@@ -60,7 +60,6 @@ Partial Public Class Form1
         '获得小数点后的位数
         Dim iAfterPointCount As UInteger = strNumber.Length - iPoint - 1
         Dim result As Double
-        Dim Str_Language As String
         Try
             '如果有小数点
             If iAfterPointCount Then
@@ -78,8 +77,7 @@ Partial Public Class Form1
             End If
             Return result
         Catch ex As Exception
-            Str_Language = Language
-            Select Case Str_Language
+            Select Case Language
                 Case "en"
                     MsgBox("Turn digital format string error", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Type)
                 Case "zh-CHS"
@@ -308,7 +306,7 @@ Partial Public Class Form1
         DataGridView1.Item("Column耳语", iIndex).Value = Column耳语.Items(0)
 
         ' The default alias uses the 1-based row number, e.g. row index 4 gives "CH.005".
-        DataGridView1.Item("Column信道别名", iIndex).Value = "CH." + String.Format("{0:000}", (iIndex + 1)).ToString
+        DataGridView1.Item("Column信道别名", iIndex).Value = "CH." + String.Format("{0:000}", (iIndex + 1))
 
     End Sub
 
@@ -430,16 +428,11 @@ Partial Public Class Form1
 
     Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
         If DataGridView1.CurrentCell.ColumnIndex < 2 Then
-            Dim editingTextBox As DataGridViewTextBoxEditingControl = New DataGridViewTextBoxEditingControl
-            editingTextBox = CType(e.Control, DataGridViewTextBoxEditingControl)
-            editingTextBox = CType(e.Control, DataGridViewTextBoxEditingControl)
+            Dim editingTextBox As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
 
             RemoveHandler editingTextBox.KeyPress, AddressOf Cells_KeyPress
             AddHandler editingTextBox.KeyPress, AddressOf Cells_KeyPress
         ElseIf DataGridView1.CurrentCell.ColumnIndex = 2 Or DataGridView1.CurrentCell.ColumnIndex = 3 Then
-            EditCellComboBox = New DataGridViewComboBoxEditingControl
-
-            EditCellComboBox = CType(e.Control, ComboBox)
             EditCellComboBox = CType(e.Control, ComboBox)
             ' The DropDown style lets the tone cells take typed values of up to 5 characters as
             ' well as list entries.
@@ -449,9 +442,7 @@ Partial Public Class Form1
             RemoveHandler EditCellComboBox.KeyPress, AddressOf Cells_KeyPress
             AddHandler EditCellComboBox.KeyPress, AddressOf Cells_KeyPress
         ElseIf DataGridView1.CurrentCell.ColumnIndex = CHNameColumnIndex Then
-            Dim Partneditingtextbox As DataGridViewTextBoxEditingControl = New DataGridViewTextBoxEditingControl
-            Partneditingtextbox = CType(e.Control, DataGridViewTextBoxEditingControl)
-            Partneditingtextbox = CType(e.Control, DataGridViewTextBoxEditingControl)
+            Dim Partneditingtextbox As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
             Partneditingtextbox.CharacterCasing = CharacterCasing.Upper
             ' Reset so the invalid-character message appears once per edit of the alias cell.
             F_KeyPress = False
@@ -595,7 +586,7 @@ Partial Public Class Form1
         ToolStripStatusLabel端口.Text = COMToolStripMenuItem.ComboBox.Text
         ' The port name is applied only here and at load, so a chosen port takes effect when the
         ' pointer leaves the menu.
-        SerialPort1.PortName = COMToolStripMenuItem.ComboBox.Text.ToString()
+        SerialPort1.PortName = COMToolStripMenuItem.ComboBox.Text
     End Sub
     ' 画GroupBox1
     ' 画GroupBox1的边框

@@ -287,7 +287,7 @@ Partial Public Class Form1
         If Me.NumericUpDown晶体偏差.Value < &H80 Then
             DefMax = Me.NumericUpDown晶体偏差.Value
         Else
-            DefMax = CDec(&HFF) - Me.NumericUpDown晶体偏差.Value
+            DefMax = &HFF - Me.NumericUpDown晶体偏差.Value
         End If
         Me.NumericUpDownCTCLDevL.Maximum = DefMax
         Me.NumericUpDownCTCLDevM.Maximum = DefMax

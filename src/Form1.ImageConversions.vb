@@ -145,9 +145,7 @@ Partial Public Class Form1
 
     End Function
     Sub Channel_Freq_Write(ByVal Address As Integer, ByVal Temp_Value As String)
-        Dim i As Integer
         Dim Freq As UInteger
-        Dim Freq_HEX As String
         Dim Temp_TAB(3) As Byte
         ' The Double to UInteger conversion rounds to whole Hz. It throws if the value is negative
         ' or above the UInteger range.
@@ -169,9 +167,7 @@ Partial Public Class Form1
         End If
     End Sub
     Sub SFT_Freq_Write(ByVal Address As Integer, ByVal Temp_Value As String)
-        Dim i As Integer
         Dim Freq As UInteger
-        Dim Freq_HEX As String
         Dim Temp_TAB(3) As Byte
 
       
@@ -199,9 +195,9 @@ Partial Public Class Form1
             ' The text then has exactly one decimal digit: "100.0" gives 1000 and "88.5" gives
             ' 885.
             If Temp_string.Length = 5 Then
-                freq = Temp_string.ToString.Substring(0, 3) + Temp_string.ToString.Substring(4, 1)
+                freq = Temp_string.Substring(0, 3) + Temp_string.Substring(4, 1)
             Else
-                freq = Temp_string.ToString.Substring(0, 2) + Temp_string.ToString.Substring(3, 1)
+                freq = Temp_string.Substring(0, 2) + Temp_string.Substring(3, 1)
             End If
             If G_FGet_Freq Then
                 Temp_TAB = BitConverter.GetBytes(freq)
@@ -214,13 +210,13 @@ Partial Public Class Form1
                 Channel_Data_Byte(Address + 1) = CByte("&h" & freq Mod 100)
             End If
         Else
-            If "D" = Temp_string.ToString.Substring(0, 1) Then
-                freq = Temp_string.ToString.Substring(1, 3)
+            If "D" = Temp_string.Substring(0, 1) Then
+                freq = Temp_string.Substring(1, 3)
                 ' The octal code is stored as binary: "D023" gives 19, so bytes 00 13. Then 0x80
                 ' is added for N, or 0xC0 for I, as the reader expects.
                 Channel_Data_Byte(Address + 1) = CLng("&H" + Hex("&O" & freq)) And &HFF
                 Channel_Data_Byte(Address + 0) = (CLng("&H" + Hex("&O" & freq)) And &HFF00) >> 8
-                If "N" = Temp_string.ToString.Substring(4, 1) Then Channel_Data_Byte(Address + 0) += &H80 Else Channel_Data_Byte(Address + 0) += &HC0
+                If "N" = Temp_string.Substring(4, 1) Then Channel_Data_Byte(Address + 0) += &H80 Else Channel_Data_Byte(Address + 0) += &HC0
             Else
                 ' Any text that is neither numeric nor starts with D is stored as FFFF, which the
                 ' reader treats as no tone.
@@ -261,7 +257,7 @@ Partial Public Class Form1
         Else
             ' Encoding.Default is the system ANSI code page. Only the first three bytes are used,
             ' and missing ones become &HFF.
-            temtabValue = System.Text.ASCIIEncoding.Default.GetBytes(TextBox写频密码.Text.ToString)
+            temtabValue = System.Text.Encoding.Default.GetBytes(TextBox写频密码.Text)
             For i = 0 To 2
                 If i > UBound(temtabValue) Then
                     Parrword_Byte_Tab(i) = &HFF

@@ -10,17 +10,11 @@ Partial Public Class Form1
         Dim LoopA As Integer
         Dim LoopB As Integer
         Dim LoopC As Integer
-        Dim TempS As String
         Dim TempD As Double
-        Dim TempChar(15) As Byte
         '-----------------------------------------------------------------------------
         Dim TempF As UInt32
         Dim TempByte(5) As Byte
         '-----------------------------------------------------------------------------
-
-        LoopA = 0
-
-        LoopC = 0
 
         If F_Debugging = False Then
 

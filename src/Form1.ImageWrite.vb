@@ -208,7 +208,7 @@ Partial Public Class Form1
 
         '-----------开机画面第二排---------------
         i = &HC20
-        Call_Name_Byte = System.Text.Encoding.Default.GetBytes(TextBox开机显示2.Text.ToString)
+        Call_Name_Byte = System.Text.Encoding.Default.GetBytes(TextBox开机显示2.Text)
         For j = 0 To 5 Step 1
             ' Past the end of the text, the slot is padded with 0x2B, written as is without
             ' GetASCIINum. An empty text gives six 0xFF instead. Text beyond six bytes is dropped.
@@ -230,7 +230,7 @@ Partial Public Class Form1
         '-----------开机画面第一排---------------
         i = &HC28
         ' The first display line at &HC28 follows the same rules.
-        Call_Name_Byte = System.Text.Encoding.Default.GetBytes(TextBox开机显示1.Text.ToString)
+        Call_Name_Byte = System.Text.Encoding.Default.GetBytes(TextBox开机显示1.Text)
         For j = 0 To 5 Step 1
             If j > UBound(Call_Name_Byte) Then
                 If (j <> 0) Then
@@ -249,7 +249,7 @@ Partial Public Class Form1
 
         '-----------DTMF呼号设置---------------
         i = &HC50
-        Call_Name_Byte = System.Text.Encoding.Default.GetBytes(TextBoxPTTID.Text.ToString)
+        Call_Name_Byte = System.Text.Encoding.Default.GetBytes(TextBoxPTTID.Text)
         ' Up to 16 bytes go through GetDTMFNum, and the rest are 0xFF.
         For j = 0 To 15 Step 1
             If j > UBound(Call_Name_Byte) Then
@@ -261,8 +261,7 @@ Partial Public Class Form1
 
         '-----------电子串号---------------
         i = &H28
-        ReDim System_Name_3_Byte(7)
-        System_Name_3_Byte = System.Text.Encoding.Default.GetBytes(TextBox电子串号.Text.ToString)
+        System_Name_3_Byte = System.Text.Encoding.Default.GetBytes(TextBox电子串号.Text)
         ' Serial bytes are copied raw, without GetASCIINum, cut to 8 and padded with 0xFF.
         For j = 0 To 7 Step 1
             If j > UBound(System_Name_3_Byte) Then
@@ -304,15 +303,15 @@ Partial Public Class Form1
         ' 15.
         Channel_Data_Byte(j + 3) = Convert.ToInt64(NumericUpDownCOMP_T.Value << 4) Or &H6
         Channel_Data_Byte(j + 4) = Convert.ToByte(NumericUpDownCOMP_CTRL.Value)
-        Channel_Data_Byte(j + 5) = Convert.ToByte(&HC0)
+        Channel_Data_Byte(j + 5) = &HC0
 
         Channel_Data_Byte(j + 6) = Convert.ToByte(NumericUpDownFNG_TX.Value)
         ' TX_G is shifted one bit left, so bit 0 is always 0 and TX_G can be at most 127.
         Channel_Data_Byte(j + 7) = Convert.ToInt64(NumericUpDownTX_G.Value << 1)
         Channel_Data_Byte(j + 8) = Convert.ToByte(NumericUpDownFNG_RX.Value)
-        Channel_Data_Byte(j + 9) = Convert.ToByte(&H0)
-        Channel_Data_Byte(j + 10) = Convert.ToByte(&H0)
-        Channel_Data_Byte(j + 11) = Convert.ToByte(&H20)
+        Channel_Data_Byte(j + 9) = &H0
+        Channel_Data_Byte(j + 10) = &H0
+        Channel_Data_Byte(j + 11) = &H20
         ' The amplitude sits in bits 6-7, so only 0 to 3 fit. Example: 2 gives &H80, and 4 makes
         ' Convert.ToByte throw.
         Channel_Data_Byte(j + 12) = Convert.ToByte(NumericUpDown宽带幅度.Value << 6)
@@ -683,9 +682,8 @@ Partial Public Class Form1
         btsKey(18) = C_Key_MONI
         btsKey(19) = C_Key_LAMP
 
-        Dim btss() As Byte = btsKey
-        For j = 0 To UBound(btss) Step 1
-            Channel_Data_Byte(j8 + j) = btss(j)
+        For j = 0 To UBound(btsKey) Step 1
+            Channel_Data_Byte(j8 + j) = btsKey(j)
         Next
 
         '-----------静噪等级表---------------
@@ -927,16 +925,14 @@ Partial Public Class Form1
         bts2(36) = C_DTMF
 
 
-        Dim btss2() As Byte = bts2
-
         ' The 37 menu codes go to &H720-&H744.
-        For j8 = 0 To UBound(btss2)
-            Channel_Data_Byte(i + j8) = btss2(j8)
+        For j8 = 0 To UBound(bts2)
+            Channel_Data_Byte(i + j8) = bts2(j8)
         Next
 
         j = &H750
         ' The stored count is 37 - 3 = 34, three fewer than the codes written.
-        Channel_Data_Byte(j) = (UBound(btss2) + 1 - 3)
+        Channel_Data_Byte(j) = (UBound(bts2) + 1 - 3)
         i = &H751
         ' CHSUM must fit in one byte.
         Channel_Data_Byte(i) = CHSUM
@@ -982,10 +978,9 @@ Partial Public Class Form1
         KeysL2(35) = 2
         KeysL2(36) = 2
 
-        Dim btss3() As Byte = KeysL2
         ' The 37 default values go to &H752-&H776, one per menu code position.
-        For j8 = 0 To UBound(btss3)
-            Channel_Data_Byte(j + j8) = btss3(j8)
+        For j8 = 0 To UBound(KeysL2)
+            Channel_Data_Byte(j + j8) = KeysL2(j8)
         Next
 
         '-----------扫描和菜单名称---------------

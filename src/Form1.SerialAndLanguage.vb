@@ -55,7 +55,7 @@ Partial Public Class Form1
                     ToolStripStatusLabel端口.Text = COMToolStripMenuItem.ComboBox.Text
                     '-------------------------------------------------------------------------
                     '发一次COM完成，重新复制串行端口
-                    SerialPort1.PortName = COMToolStripMenuItem.ComboBox.Text.ToString
+                    SerialPort1.PortName = COMToolStripMenuItem.ComboBox.Text
                     '-------------------------------------------------------------------------
                     '自己用的定时器，重新计时，发送起始字符
                     RSR232Time = C_UART_TIMEOUT
@@ -822,9 +822,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBoxPTTID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxPTTID.KeyPress
-        ' Accepts only DTMF characters: digits, # and *, A to D in either case, and backspace
-        ' (Chr(8)). Handled = True discards every other key.
-        If Char.IsDigit(e.KeyChar) Or CStr(e.KeyChar) = "#" Or CStr(e.KeyChar) = "*" Or CStr(e.KeyChar) = "A" Or CStr(e.KeyChar) = "B" Or CStr(e.KeyChar) = "C" Or CStr(e.KeyChar) = "D" Or e.KeyChar = Chr(8) Or CStr(e.KeyChar) = "a" Or CStr(e.KeyChar) = "b" Or CStr(e.KeyChar) = "c" Or CStr(e.KeyChar) = "d" Then
+        ' Accepts only DTMF characters: digits, # and *, A to D in either case, and backspace.
+        ' Handled = True discards every other key.
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = "#" Or e.KeyChar = "*" Or e.KeyChar = "A" Or e.KeyChar = "B" Or e.KeyChar = "C" Or e.KeyChar = "D" Or e.KeyChar = ControlChars.Back Or e.KeyChar = "a" Or e.KeyChar = "b" Or e.KeyChar = "c" Or e.KeyChar = "d" Then
             e.Handled = False
         Else
             e.Handled = True
