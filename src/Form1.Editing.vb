@@ -632,8 +632,8 @@ Partial Public Class Form1
         '打开设置密码
         F_Debugging_Type = False
         F_Debugging = False
-        F_WriteParrword = False
-        F_ReadParrword = False
+        F_WritePassword = False
+        F_ReadPassword = False
         读频提示框.ShowDialog()
 
     End Sub
@@ -648,8 +648,8 @@ Partial Public Class Form1
         '打开设置密码
         F_Debugging_Type = False
         F_Debugging = False
-        F_WriteParrword = False
-        F_ReadParrword = False
+        F_WritePassword = False
+        F_ReadPassword = False
         写频提示框.ShowDialog()
     End Sub
     'New File MenuItem

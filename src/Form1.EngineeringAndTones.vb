@@ -44,9 +44,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button参数读频_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         F_Debugging = True
-        F_WriteParrword = False
+        F_WritePassword = False
         F_Debugging_Type = False
-        F_ReadParrword = False
+        F_ReadPassword = False
         ' Commits a cell still in edit mode so its value is in the grid before the modal dialog
         ' opens.
         Me.DataGridView1.EndEdit()
@@ -57,9 +57,9 @@ Partial Public Class Form1
     Private Sub Button参数写频_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         F_Debugging = True
-        F_WriteParrword = False
+        F_WritePassword = False
         F_Debugging_Type = False
-        F_ReadParrword = False
+        F_ReadPassword = False
         Me.DataGridView1.EndEdit()
         写频提示框.ShowDialog()
 
@@ -85,16 +85,16 @@ Partial Public Class Form1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         F_Debugging_Type = False
         F_Debugging = True
-        F_WriteParrword = False
-        F_ReadParrword = False
+        F_WritePassword = False
+        F_ReadPassword = False
         写频提示框.ShowDialog()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         F_Debugging = True
         F_Debugging_Type = False
-        F_WriteParrword = False
-        F_ReadParrword = False
+        F_WritePassword = False
+        F_ReadPassword = False
         读频提示框.ShowDialog()
     End Sub
 
@@ -105,8 +105,8 @@ Partial Public Class Form1
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         F_Debugging_Type = True
         F_Debugging = False
-        F_WriteParrword = False
-        F_ReadParrword = False
+        F_WritePassword = False
+        F_ReadPassword = False
         写频提示框.ShowDialog()
     End Sub
 
@@ -116,8 +116,8 @@ Partial Public Class Form1
     Private Sub Button密码修改_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button密码修改.Click
         F_Debugging_Type = False
         F_Debugging = False
-        F_WriteParrword = True
-        F_ReadParrword = False
+        F_WritePassword = True
+        F_ReadPassword = False
         写频提示框.ShowDialog()
 
     End Sub
@@ -125,8 +125,8 @@ Partial Public Class Form1
     Private Sub Button读密码_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button读密码.Click
         F_Debugging_Type = False
         F_Debugging = False
-        F_WriteParrword = False
-        F_ReadParrword = True
+        F_WritePassword = False
+        F_ReadPassword = True
         读频提示框.ShowDialog()
     End Sub
 

@@ -247,22 +247,22 @@ Partial Public Class Form1
             End If
         End If
     End Function
-    Sub Get_Parrword() 'Get the Parrword
+    Sub Get_Password() 'Get the Password
         Dim i As Integer
         Dim temtabValue As Byte()
-        If F_ReadParrword Then
-            Parrword_Byte_Tab(0) = 53 'ASC("5")
-            Parrword_Byte_Tab(1) = 50 'ASC("2")
-            Parrword_Byte_Tab(2) = 48 'ASC("0")
+        If F_ReadPassword Then
+            Password_Byte_Tab(0) = 53 'ASC("5")
+            Password_Byte_Tab(1) = 50 'ASC("2")
+            Password_Byte_Tab(2) = 48 'ASC("0")
         Else
             ' Encoding.Default is the system ANSI code page. Only the first three bytes are used,
             ' and missing ones become &HFF.
             temtabValue = System.Text.Encoding.Default.GetBytes(TextBox写频密码.Text)
             For i = 0 To 2
                 If i > UBound(temtabValue) Then
-                    Parrword_Byte_Tab(i) = &HFF
+                    Password_Byte_Tab(i) = &HFF
                 Else
-                    Parrword_Byte_Tab(i) = temtabValue(i)
+                    Password_Byte_Tab(i) = temtabValue(i)
                 End If
             Next
         End If

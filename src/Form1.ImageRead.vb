@@ -19,7 +19,7 @@ Partial Public Class Form1
         If F_Debugging = False Then
 
             '基本设置
-            If (F_ReadParrword = False) Then
+            If (F_ReadPassword = False) Then
                 '接收发射频率
                 TextBox接收频率.Text = Channel_Freq(C_FRAddress)
                 ' The first item of each tone list is passed in with the buffer offset.
@@ -208,7 +208,7 @@ Partial Public Class Form1
             Else
 
                 '密码显示
-                LoopC = C_ParrwordAddress
+                LoopC = C_PasswordAddress
                 ' Only the first three bytes are copied from byte 172. The other five stay zero
                 ' and decode as NUL characters.
                 Dim TempByteN(7) As Byte

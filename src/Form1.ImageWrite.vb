@@ -375,7 +375,7 @@ Partial Public Class Form1
         Channel_Freq_Write(i + 7, TextBox中频.Text) '中频
 
         '-----------密码设置---------------
-        Parrword_Write(TextBox确认新密码.Text)
+        Password_Write(TextBox确认新密码.Text)
 
 
         '-----------电压设置---------------
@@ -1188,19 +1188,19 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' 密码设置: the new password into bytes C_ParrwordAddress to +2. Channel_Data_Write and the
-    ''' password change (F_WriteParrword) both call it with TextBox确认新密码's text.
+    ''' 密码设置: the new password into bytes C_PasswordAddress to +2. Channel_Data_Write and the
+    ''' password change (F_WritePassword) both call it with TextBox确认新密码's text.
     ''' </summary>
-    Sub Parrword_Write(ByVal Parrword_Text As String)
+    Sub Password_Write(ByVal Password_Text As String)
         Dim j As Integer
-        Dim Parrword_Byte() As Byte
-        Parrword_Byte = System.Text.Encoding.Default.GetBytes(Parrword_Text)
+        Dim Password_Byte() As Byte
+        Password_Byte = System.Text.Encoding.Default.GetBytes(Password_Text)
         ' Only the first three raw bytes of the password are kept. Missing bytes become 0xFF.
         For j = 0 To 2
-            If j > UBound(Parrword_Byte) Then
-                Channel_Data_Byte(j + C_ParrwordAddress) = &HFF
+            If j > UBound(Password_Byte) Then
+                Channel_Data_Byte(j + C_PasswordAddress) = &HFF
             Else
-                Channel_Data_Byte(j + C_ParrwordAddress) = Parrword_Byte(j)
+                Channel_Data_Byte(j + C_PasswordAddress) = Password_Byte(j)
             End If
         Next
     End Sub

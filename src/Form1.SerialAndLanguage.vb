@@ -140,7 +140,7 @@ Partial Public Class Form1
     '本次要传送的块地址（每块16字节）
     Dim RSR232_Block_TAB() As Integer
     '密码修改的新密码，开始时从 TextBox确认新密码 取出，接收线程不碰控件
-    Dim RSR232_New_Parrword As String = ""
+    Dim RSR232_New_Password As String = ""
     'Mono 下的接收轮询线程
     Dim RSR232_Poll_Thread As System.Threading.Thread = Nothing
     Dim RSR232_Poll_Lock As New Object
@@ -152,11 +152,11 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub RSR232_Start(ByVal Com As Byte)
         '写频先由界面生成镜像；密码修改只改读回的密码块
-        If Com = C_UART_COM_WRITEDATA And F_WriteParrword = False Then
+        If Com = C_UART_COM_WRITEDATA And F_WritePassword = False Then
             Channel_Data_Write()
         End If
-        RSR232_New_Parrword = TextBox确认新密码.Text
-        Get_Parrword()
+        RSR232_New_Password = TextBox确认新密码.Text
+        Get_Password()
         RSR232_Block_List()
         '进度条最大值 = 要传送的字节数
         Select Case Com
@@ -186,9 +186,9 @@ Partial Public Class Form1
     Sub RSR232_Block_List()
         Dim Address As Integer
         Dim n As Integer = 0
-        If F_WriteParrword Or F_ReadParrword Then
+        If F_WritePassword Or F_ReadPassword Then
             '密码：读(0)后写(1)，或两块都读
-            RSR232_Block_TAB = Parrword_I2CAddress_TAB.Clone()
+            RSR232_Block_TAB = Password_I2CAddress_TAB.Clone()
         ElseIf F_Debugging Then
             '调试参数块
             RSR232_Block_TAB = Debug_I2CAddress_TAB.Clone()
@@ -224,9 +224,9 @@ Partial Public Class Form1
             Rsr232ReceivedBuffe_Index = 0
             RSR232Stact = 1 '等握手应答
             Rsr232SendBuffe(0) = C_UART_COM_START
-            Rsr232SendBuffe(1) = Parrword_Byte_Tab(0)
-            Rsr232SendBuffe(2) = Parrword_Byte_Tab(1)
-            Rsr232SendBuffe(3) = Parrword_Byte_Tab(2)
+            Rsr232SendBuffe(1) = Password_Byte_Tab(0)
+            Rsr232SendBuffe(2) = Password_Byte_Tab(1)
+            Rsr232SendBuffe(3) = Password_Byte_Tab(2)
             RSR232_Write(4)
         End SyncLock
     End Sub
@@ -263,7 +263,7 @@ Partial Public Class Form1
     End Sub
 
     '握手回 C_UART_COM_ERROR：在UI线程上结束传输，提示密码错误
-    Sub RSR232_Parrword_Error()
+    Sub RSR232_Password_Error()
         ' The transfer is shut first, so Timer1 cannot time out behind the message box.
         RSR232_OverTime_Exit()
         Select Case Language
@@ -286,7 +286,7 @@ Partial Public Class Form1
         Rsr232SendBuffe(3) = RSR232ByteJS
         ' Every block of a read is read. The password change reads its first block and writes the
         ' second.
-        If RSR232Com = C_UART_COM_READDATA Or (F_WriteParrword And DataTAB_Index = 0) Then
+        If RSR232Com = C_UART_COM_READDATA Or (F_WritePassword And DataTAB_Index = 0) Then
             RSR232Stact = 2 '等读应答
             Rsr232SendBuffe(0) = C_UART_COM_READDATA
             RSR232_Write(4)
@@ -343,7 +343,7 @@ Partial Public Class Form1
                         Rsr232ReceivedBuffe_Index = 0
                         RSR232Stact = 0
                         RSR232Time = C_UART_TIMEOUT
-                        Me.BeginInvoke(New MethodInvoker(AddressOf RSR232_Parrword_Error))
+                        Me.BeginInvoke(New MethodInvoker(AddressOf RSR232_Password_Error))
                     Else
                         Rsr232ReceivedBuffe_Index = 0
                     End If
@@ -355,8 +355,8 @@ Partial Public Class Form1
                                 Channel_Data_Byte(Address + i) = Rsr232ReceivedBuffe(4 + i)
                             Next
                             '密码修改：读回的块换上新密码再写
-                            If F_WriteParrword Then
-                                Parrword_Write(RSR232_New_Parrword)
+                            If F_WritePassword Then
+                                Password_Write(RSR232_New_Password)
                             End If
                             RSR232_Next_Block()
                         Else

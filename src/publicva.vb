@@ -16,7 +16,7 @@ Module publicva
     Public Const C_UART_COM_RX As Byte = 3
     Public Const C_UART_RWDATALength As Byte = 16
     Public Const C_UART_TIMEOUT As Integer = 300
-    Public Const C_ParrwordAddress As Integer = &HAC '172
+    Public Const C_PasswordAddress As Integer = &HAC '172
     Public Const C_CHAddress As Integer = &HD40
     Public Const C_FRAddress As Integer = &HD30
     Public Const C_OFFSETAddress As Integer = &HCB8
@@ -36,7 +36,7 @@ Module publicva
     ''' <summary>
     ''' Both entries hold the same address.
     ''' </summary>
-    Public Parrword_I2CAddress_TAB() As Integer = {&HA0, &HA0}
+    Public Password_I2CAddress_TAB() As Integer = {&HA0, &HA0}
 
     Public RSR232Time As Integer
     Public Time_Count As Integer
@@ -68,7 +68,7 @@ Module publicva
     ''' <summary>
     ''' Three bytes, indexes 0 to 2.
     ''' </summary>
-    Public Parrword_Byte_Tab(2) As Byte
+    Public Password_Byte_Tab(2) As Byte
     Public EditCellComboBox As ComboBox
     Public F_KeyPress As Boolean
     ''' <summary>
@@ -79,8 +79,8 @@ Module publicva
     Public RX_Alert_Time() As Byte = {0, 3, 5, 10, 20, 30, 60, 120, 240, 255}
     Public F_Debugging As Boolean = False
     Public F_Debugging_Type As Boolean = False
-    Public F_WriteParrword As Boolean = False
-    Public F_ReadParrword As Boolean = False
+    Public F_WritePassword As Boolean = False
+    Public F_ReadPassword As Boolean = False
     Public F_ReadSerialNo As Boolean = False
     Public F_COM_TrueOrFlase As Boolean = False
     Public F_RSR232_End As Boolean = False

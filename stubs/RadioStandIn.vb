@@ -16,7 +16,7 @@ Module RadioStandIn
     Const C_UART_COM_READDATA As Byte = &H52
     Const C_UART_COM_CLOSE As Byte = &H53
     Const C_UART_COM_Restart As Byte = 1
-    Const C_ParrwordAddress As Integer = &HAC
+    Const C_PasswordAddress As Integer = &HAC
 
     Dim Image(C_DataTABSum - 1) As Byte
     Dim ImagePath As String
@@ -49,7 +49,7 @@ Module RadioStandIn
                 Case C_UART_COM_START
                     Dim Pass() As Byte = Take(3)
                     LoadImage()
-                    Dim Own() As Byte = {Image(C_ParrwordAddress), Image(C_ParrwordAddress + 1), Image(C_ParrwordAddress + 2)}
+                    Dim Own() As Byte = {Image(C_PasswordAddress), Image(C_PasswordAddress + 1), Image(C_PasswordAddress + 2)}
                     ' Accepted: its own password, no password set (FF FF FF), or "520" (sent for a
                     ' password read).
                     InSession = Same(Pass, Own) OrElse Same(Own, New Byte() {&HFF, &HFF, &HFF}) _

@@ -139,7 +139,7 @@ Public Class RadioTests
         Run(Sub()
                 UsePorts("/dev/ttyUSB0")
                 Dim Blank() As Byte = Enumerable.Repeat(CByte(&H11), C_DataTABSum).ToArray()
-                Blank(C_ParrwordAddress) = &HFF : Blank(C_ParrwordAddress + 1) = &HFF : Blank(C_ParrwordAddress + 2) = &HFF
+                Blank(C_PasswordAddress) = &HFF : Blank(C_PasswordAddress + 1) = &HFF : Blank(C_PasswordAddress + 2) = &HFF
                 File.WriteAllBytes(Image, Blank)
                 Main.TabControl1.SelectedTab = Main.TabPage3
                 Main.TextBox密码.Text = "771081"
