@@ -2,15 +2,15 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        RSR232Time = RSR232Time - 1
+        RS232Time = RS232Time - 1
         Time_Count = Time_Count + 1
 
         '-------------------------------------------------------------------------
         '信道表、所有参数都读完后
-        If 0 = F_RSR232_End Then
+        If 0 = F_RS232_End Then
             '-------------------------------------------------------------------------
             '要发送超时
-            If 0 = RSR232Time Then
+            If 0 = RS232Time Then
                 '-------------------------------------------------------------------------
                 'COM没打开，则关掉定时器，重发，直到发完所有的COM
                 COM_Count = COM_Count + 1
@@ -24,7 +24,7 @@ Partial Public Class Form1
                         Case "zh-CHS"
                             Call MsgBox("传输中断请检测线路连接后重试!!!", vbExclamation + vbDefaultButton1, Type)
                     End Select
-                    RSR232_OverTime_Exit()
+                    RS232_OverTime_Exit()
                 Else
                     '-------------------------------------------------------------------------
                     '保留收到的空字节(0x00)
@@ -58,10 +58,10 @@ Partial Public Class Form1
                     SerialPort1.PortName = COMToolStripMenuItem.ComboBox.Text
                     '-------------------------------------------------------------------------
                     '自己用的定时器，重新计时，发送起始字符
-                    RSR232Time = C_UART_TIMEOUT
+                    RS232Time = C_UART_TIMEOUT
                     '-------------------------------------------------------------------------
                     '重新打开串行端口
-                    ' As in RSR232_Start, a port that will not open waits out its timeout like one
+                    ' As in RS232_Start, a port that will not open waits out its timeout like one
                     ' that does not answer.
                     Try
                         SerialPort1.Open()
@@ -71,7 +71,7 @@ Partial Public Class Form1
                     '准备发送起始程序
                     UART_Send_COM_START()
                 End If
-            ElseIf 0 = RSR232Stact Then
+            ElseIf 0 = RS232State Then
                 '-------------------------------------------------------------------------
                 '非读写的时候，计数到2清零
                 If Time_Count >= 2 Then
@@ -81,7 +81,7 @@ Partial Public Class Form1
             Else
                 ' Each command updates its own dialog. JianDouValue must stay within the progress
                 ' bar's range or setting Value throws. D4 pads it, e.g. 37 shows as "0037".
-                Select Case RSR232Com
+                Select Case RS232Com
                     Case C_UART_COM_READDATA
                         读频提示框.ProgressBar读频.Value = JianDouValue
                         读频提示框.Label1.Text = "Byte:    " & String.Format("{0:D4}", JianDouValue)
@@ -92,19 +92,19 @@ Partial Public Class Form1
             End If
         Else
             '-------------------------------------------------------------------------
-            '读写时允许定时发命令,都读过了或者中断的话，F_RSR232_End=1，就没这函数了
-            Select Case RSR232Com
+            '读写时允许定时发命令,都读过了或者中断的话，F_RS232_End=1，就没这函数了
+            Select Case RS232Com
                 '-------------------------------------------------------------------------
-                '读写命令完成(除了读写条码)，F_RSR232_End=1
+                '读写命令完成(除了读写条码)，F_RS232_End=1
                 Case C_UART_COM_READDATA
                     ' The closing command is sent and the transfer shut down before the received
                     ' bytes are decoded into the grid. Writing has nothing to decode.
-                    RSR232_SendCom(C_UART_COM_NotChanged)
-                    RSR232_OverTime_Exit()
+                    RS232_SendCom(C_UART_COM_NotChanged)
+                    RS232_OverTime_Exit()
                     Channel_Data_Read()
                 Case C_UART_COM_WRITEDATA
-                    RSR232_SendCom(C_UART_COM_Restart)
-                    RSR232_OverTime_Exit()
+                    RS232_SendCom(C_UART_COM_Restart)
+                    RS232_OverTime_Exit()
             End Select
         End If
     End Sub
@@ -138,38 +138,38 @@ Partial Public Class Form1
 
 #Region "串口读写"
     '本次要传送的块地址（每块16字节）
-    Dim RSR232_Block_TAB() As Integer
+    Dim RS232_Block_TAB() As Integer
     '密码修改的新密码，开始时从 TextBox确认新密码 取出，接收线程不碰控件
-    Dim RSR232_New_Password As String = ""
+    Dim RS232_New_Password As String = ""
     'Mono 下的接收轮询线程
-    Dim RSR232_Poll_Thread As System.Threading.Thread = Nothing
-    Dim RSR232_Poll_Lock As New Object
+    Dim RS232_Poll_Thread As System.Threading.Thread = Nothing
+    Dim RS232_Poll_Lock As New Object
 
     ''' <summary>
     ''' The dialogs' Button1 starts a transfer here with C_UART_COM_READDATA (读频提示框) or
     ''' C_UART_COM_WRITEDATA (写频提示框). Timer1_Tick then watches it, and closes it when
-    ''' F_RSR232_End is set.
+    ''' F_RS232_End is set.
     ''' </summary>
-    Public Sub RSR232_Start(ByVal Com As Byte)
+    Public Sub RS232_Start(ByVal Com As Byte)
         '写频先由界面生成镜像；密码修改只改读回的密码块
         If Com = C_UART_COM_WRITEDATA And F_WritePassword = False Then
             Channel_Data_Write()
         End If
-        RSR232_New_Password = TextBox确认新密码.Text
+        RS232_New_Password = TextBox确认新密码.Text
         Get_Password()
-        RSR232_Block_List()
+        RS232_Block_List()
         '进度条最大值 = 要传送的字节数
         Select Case Com
             Case C_UART_COM_READDATA
-                读频提示框.ProgressBar读频.Maximum = (UBound(RSR232_Block_TAB) + 1) * C_UART_RWDATALength
+                读频提示框.ProgressBar读频.Maximum = (UBound(RS232_Block_TAB) + 1) * C_UART_RWDATALength
             Case C_UART_COM_WRITEDATA
-                写频提示框.ProgressBar写频.Maximum = (UBound(RSR232_Block_TAB) + 1) * C_UART_RWDATALength
+                写频提示框.ProgressBar写频.Maximum = (UBound(RS232_Block_TAB) + 1) * C_UART_RWDATALength
         End Select
         ' UART_Send_COM_START resets the block counters, here and on each retry.
         COM_Count = 0
-        F_RSR232_End = False
-        RSR232Com = Com
-        RSR232Time = C_UART_TIMEOUT
+        F_RS232_End = False
+        RS232Com = Com
+        RS232Time = C_UART_TIMEOUT
         ' A port that will not open is treated like one that does not answer: Timer1_Tick's
         ' timeout moves on to the next port.
         Try
@@ -183,26 +183,26 @@ Partial Public Class Form1
     End Sub
 
     '各模式的块地址表
-    Sub RSR232_Block_List()
+    Sub RS232_Block_List()
         Dim Address As Integer
         Dim n As Integer = 0
         If F_WritePassword Or F_ReadPassword Then
             '密码：读(0)后写(1)，或两块都读
-            RSR232_Block_TAB = Password_I2CAddress_TAB.Clone()
+            RS232_Block_TAB = Password_I2CAddress_TAB.Clone()
         ElseIf F_Debugging Then
             '调试参数块
-            RSR232_Block_TAB = Debug_I2CAddress_TAB.Clone()
+            RS232_Block_TAB = Debug_I2CAddress_TAB.Clone()
         Else
-            ReDim RSR232_Block_TAB(C_DataTABSum \ C_UART_RWDATALength)
+            ReDim RS232_Block_TAB(C_DataTABSum \ C_UART_RWDATALength)
             ' Whole blocks from 0 to &H1FF0. F_Debugging_Type moves them all; a plain read or
             ' write leaves out the Debug_I2CAddress_TAB blocks.
             For Address = 0 To C_DataTABSum - C_UART_RWDATALength Step C_UART_RWDATALength
                 If F_Debugging_Type Or Array.IndexOf(Debug_I2CAddress_TAB, Address) < 0 Then
-                    RSR232_Block_TAB(n) = Address
+                    RS232_Block_TAB(n) = Address
                     n = n + 1
                 End If
             Next
-            ReDim Preserve RSR232_Block_TAB(n - 1)
+            ReDim Preserve RS232_Block_TAB(n - 1)
         End If
     End Sub
 
@@ -210,51 +210,51 @@ Partial Public Class Form1
     Sub UART_Send_COM_START()
         'Mono 不产生 DataReceived 事件：由后台线程轮询接收
         If System.Type.GetType("Mono.Runtime") IsNot Nothing Then
-            SyncLock RSR232_Poll_Lock
-                If RSR232_Poll_Thread Is Nothing Then
-                    RSR232_Poll_Thread = New System.Threading.Thread(AddressOf RSR232_Poll)
-                    RSR232_Poll_Thread.IsBackground = True
-                    RSR232_Poll_Thread.Start()
+            SyncLock RS232_Poll_Lock
+                If RS232_Poll_Thread Is Nothing Then
+                    RS232_Poll_Thread = New System.Threading.Thread(AddressOf RS232_Poll)
+                    RS232_Poll_Thread.IsBackground = True
+                    RS232_Poll_Thread.Start()
                 End If
             End SyncLock
         End If
-        SyncLock Rsr232ReceivedBuffe
+        SyncLock Rs232ReceivedBuffer
             DataTAB_Index = 0
             JianDouValue = 0
-            Rsr232ReceivedBuffe_Index = 0
-            RSR232Stact = 1 '等握手应答
-            Rsr232SendBuffe(0) = C_UART_COM_START
-            Rsr232SendBuffe(1) = Password_Byte_Tab(0)
-            Rsr232SendBuffe(2) = Password_Byte_Tab(1)
-            Rsr232SendBuffe(3) = Password_Byte_Tab(2)
-            RSR232_Write(4)
+            Rs232ReceivedBuffer_Index = 0
+            RS232State = 1 '等握手应答
+            Rs232SendBuffer(0) = C_UART_COM_START
+            Rs232SendBuffer(1) = Password_Byte_Tab(0)
+            Rs232SendBuffer(2) = Password_Byte_Tab(1)
+            Rs232SendBuffer(3) = Password_Byte_Tab(2)
+            RS232_Write(4)
         End SyncLock
     End Sub
 
     '结束命令：写完 C_UART_COM_Restart(保存)，读完 C_UART_COM_NotChanged
-    Sub RSR232_SendCom(ByVal x As Byte)
-        Rsr232SendBuffe(0) = C_UART_COM_CLOSE
-        Rsr232SendBuffe(1) = x
-        RSR232_Write(2)
+    Sub RS232_SendCom(ByVal x As Byte)
+        Rs232SendBuffer(0) = C_UART_COM_CLOSE
+        Rs232SendBuffer(1) = x
+        RS232_Write(2)
     End Sub
 
-    '发送 Rsr232SendBuffe 的前 Count 字节；端口没开就不发，由超时处理
-    Sub RSR232_Write(ByVal Count As Integer)
+    '发送 Rs232SendBuffer 的前 Count 字节；端口没开就不发，由超时处理
+    Sub RS232_Write(ByVal Count As Integer)
         Try
-            SerialPort1.Write(Rsr232SendBuffe, 0, Count)
+            SerialPort1.Write(Rs232SendBuffer, 0, Count)
         Catch ex As Exception
         End Try
     End Sub
 
     '超时、完成或密码错误后收尾
-    Sub RSR232_OverTime_Exit()
+    Sub RS232_OverTime_Exit()
         Timer1.Enabled = False
         If SerialPort1.IsOpen = True Then
             SerialPort1.Close()
         End If
-        RSR232Stact = 0
-        F_RSR232_End = False
-        Select Case RSR232Com
+        RS232State = 0
+        F_RS232_End = False
+        Select Case RS232Com
             Case C_UART_COM_READDATA
                 CloseForm("读频提示框")
             Case C_UART_COM_WRITEDATA
@@ -263,9 +263,9 @@ Partial Public Class Form1
     End Sub
 
     '握手回 C_UART_COM_ERROR：在UI线程上结束传输，提示密码错误
-    Sub RSR232_Password_Error()
+    Sub RS232_Password_Error()
         ' The transfer is shut first, so Timer1 cannot time out behind the message box.
-        RSR232_OverTime_Exit()
+        RS232_OverTime_Exit()
         Select Case Language
             Case "en"
                 Call MsgBox("Password error, please check the write password and try again!!!", vbExclamation + vbDefaultButton1, Type)
@@ -275,103 +275,103 @@ Partial Public Class Form1
     End Sub
 
     '发送当前块(DataTAB_Index)的读或写命令
-    Sub RSR232_Send_Block()
+    Sub RS232_Send_Block()
         Dim i As Integer
-        Dim Address As Integer = RSR232_Block_TAB(DataTAB_Index)
-        RSR232Page = Address >> 8
-        RSR232Add = Address And &HFF
-        RSR232ByteJS = C_UART_RWDATALength
-        Rsr232SendBuffe(1) = RSR232Page
-        Rsr232SendBuffe(2) = RSR232Add
-        Rsr232SendBuffe(3) = RSR232ByteJS
+        Dim Address As Integer = RS232_Block_TAB(DataTAB_Index)
+        RS232Page = Address >> 8
+        RS232Add = Address And &HFF
+        RS232ByteJS = C_UART_RWDATALength
+        Rs232SendBuffer(1) = RS232Page
+        Rs232SendBuffer(2) = RS232Add
+        Rs232SendBuffer(3) = RS232ByteJS
         ' Every block of a read is read. The password change reads its first block and writes the
         ' second.
-        If RSR232Com = C_UART_COM_READDATA Or (F_WritePassword And DataTAB_Index = 0) Then
-            RSR232Stact = 2 '等读应答
-            Rsr232SendBuffe(0) = C_UART_COM_READDATA
-            RSR232_Write(4)
+        If RS232Com = C_UART_COM_READDATA Or (F_WritePassword And DataTAB_Index = 0) Then
+            RS232State = 2 '等读应答
+            Rs232SendBuffer(0) = C_UART_COM_READDATA
+            RS232_Write(4)
         Else
-            RSR232Stact = 3 '等写应答
-            Rsr232SendBuffe(0) = C_UART_COM_WRITEDATA
-            For i = 0 To RSR232ByteJS - 1
-                Rsr232SendBuffe(4 + i) = Channel_Data_Byte(Address + i)
+            RS232State = 3 '等写应答
+            Rs232SendBuffer(0) = C_UART_COM_WRITEDATA
+            For i = 0 To RS232ByteJS - 1
+                Rs232SendBuffer(4 + i) = Channel_Data_Byte(Address + i)
             Next
-            RSR232_Write(4 + RSR232ByteJS)
+            RS232_Write(4 + RS232ByteJS)
         End If
     End Sub
 
-    '一块完成：进度加16，发下一块；最后一块后置 F_RSR232_End，由 Timer1_Tick 收尾
-    Sub RSR232_Next_Block()
-        Rsr232ReceivedBuffe_Index = 0
-        RSR232Time = C_UART_TIMEOUT
+    '一块完成：进度加16，发下一块；最后一块后置 F_RS232_End，由 Timer1_Tick 收尾
+    Sub RS232_Next_Block()
+        Rs232ReceivedBuffer_Index = 0
+        RS232Time = C_UART_TIMEOUT
         JianDouValue = JianDouValue + C_UART_RWDATALength
         DataTAB_Index = DataTAB_Index + 1
-        If DataTAB_Index > UBound(RSR232_Block_TAB) Then
-            RSR232Stact = 0
-            F_RSR232_End = True
+        If DataTAB_Index > UBound(RS232_Block_TAB) Then
+            RS232State = 0
+            F_RS232_End = True
         Else
-            RSR232_Send_Block()
+            RS232_Send_Block()
         End If
     End Sub
 
     ''' <summary>
-    ''' Runs on a worker thread (or RSR232_Poll under Mono) and touches no control; the password
+    ''' Runs on a worker thread (or RS232_Poll under Mono) and touches no control; the password
     ''' error goes to the UI thread with BeginInvoke, so closing the port never waits on it.
-    ''' RSR232Stact: 1 handshake, 2 read answer (4 echoed bytes and 16 data bytes), 3 write answer.
+    ''' RS232State: 1 handshake, 2 read answer (4 echoed bytes and 16 data bytes), 3 write answer.
     ''' </summary>
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim i As Integer
         Dim Count As Integer
         Dim Address As Integer
-        SyncLock Rsr232ReceivedBuffe
+        SyncLock Rs232ReceivedBuffer
             Try
-                Count = Math.Min(SerialPort1.BytesToRead, Rsr232ReceivedBuffe.Length - Rsr232ReceivedBuffe_Index)
-                Rsr232ReceivedBuffe_Index += SerialPort1.Read(Rsr232ReceivedBuffe, Rsr232ReceivedBuffe_Index, Count)
+                Count = Math.Min(SerialPort1.BytesToRead, Rs232ReceivedBuffer.Length - Rs232ReceivedBuffer_Index)
+                Rs232ReceivedBuffer_Index += SerialPort1.Read(Rs232ReceivedBuffer, Rs232ReceivedBuffer_Index, Count)
             Catch ex As Exception
                 '端口已关
                 Exit Sub
             End Try
-            If Rsr232ReceivedBuffe_Index = 0 Then Exit Sub
-            Select Case RSR232Stact
+            If Rs232ReceivedBuffer_Index = 0 Then Exit Sub
+            Select Case RS232State
                 Case 1 '握手应答
-                    If Rsr232ReceivedBuffe(0) = C_UART_COM_TURE Then
-                        Rsr232ReceivedBuffe_Index = 0
-                        RSR232Time = C_UART_TIMEOUT
-                        RSR232_Send_Block()
-                    ElseIf Rsr232ReceivedBuffe(0) = C_UART_COM_ERROR Then
+                    If Rs232ReceivedBuffer(0) = C_UART_COM_TRUE Then
+                        Rs232ReceivedBuffer_Index = 0
+                        RS232Time = C_UART_TIMEOUT
+                        RS232_Send_Block()
+                    ElseIf Rs232ReceivedBuffer(0) = C_UART_COM_ERROR Then
                         '密码错误
-                        Rsr232ReceivedBuffe_Index = 0
-                        RSR232Stact = 0
-                        RSR232Time = C_UART_TIMEOUT
-                        Me.BeginInvoke(New MethodInvoker(AddressOf RSR232_Password_Error))
+                        Rs232ReceivedBuffer_Index = 0
+                        RS232State = 0
+                        RS232Time = C_UART_TIMEOUT
+                        Me.BeginInvoke(New MethodInvoker(AddressOf RS232_Password_Error))
                     Else
-                        Rsr232ReceivedBuffe_Index = 0
+                        Rs232ReceivedBuffer_Index = 0
                     End If
                 Case 2 '读应答
-                    If Rsr232ReceivedBuffe_Index >= 4 + RSR232ByteJS Then
-                        If Rsr232ReceivedBuffe(0) = C_UART_COM_READDATA And Rsr232ReceivedBuffe(1) = RSR232Page And Rsr232ReceivedBuffe(2) = RSR232Add Then
-                            Address = RSR232_Block_TAB(DataTAB_Index)
-                            For i = 0 To RSR232ByteJS - 1
-                                Channel_Data_Byte(Address + i) = Rsr232ReceivedBuffe(4 + i)
+                    If Rs232ReceivedBuffer_Index >= 4 + RS232ByteJS Then
+                        If Rs232ReceivedBuffer(0) = C_UART_COM_READDATA And Rs232ReceivedBuffer(1) = RS232Page And Rs232ReceivedBuffer(2) = RS232Add Then
+                            Address = RS232_Block_TAB(DataTAB_Index)
+                            For i = 0 To RS232ByteJS - 1
+                                Channel_Data_Byte(Address + i) = Rs232ReceivedBuffer(4 + i)
                             Next
                             '密码修改：读回的块换上新密码再写
                             If F_WritePassword Then
-                                Password_Write(RSR232_New_Password)
+                                Password_Write(RS232_New_Password)
                             End If
-                            RSR232_Next_Block()
+                            RS232_Next_Block()
                         Else
                             ' Not the echo of this block: dropped, and the timeout retries.
-                            Rsr232ReceivedBuffe_Index = 0
+                            Rs232ReceivedBuffer_Index = 0
                         End If
                     End If
                 Case 3 '写应答
-                    If Rsr232ReceivedBuffe(0) = C_UART_COM_TURE Then
-                        RSR232_Next_Block()
+                    If Rs232ReceivedBuffer(0) = C_UART_COM_TRUE Then
+                        RS232_Next_Block()
                     Else
-                        Rsr232ReceivedBuffe_Index = 0
+                        Rs232ReceivedBuffer_Index = 0
                     End If
                 Case Else '不在传输中，丢掉
-                    Rsr232ReceivedBuffe_Index = 0
+                    Rs232ReceivedBuffer_Index = 0
             End Select
         End SyncLock
     End Sub
@@ -380,7 +380,7 @@ Partial Public Class Form1
     ''' Mono on Linux never raises DataReceived, so there this thread polls the port and calls the
     ''' same handler. It ends once it finds the port closed; UART_Send_COM_START starts it again.
     ''' </summary>
-    Sub RSR232_Poll()
+    Sub RS232_Poll()
         Do
             Try
                 If SerialPort1.BytesToRead > 0 Then
@@ -389,9 +389,9 @@ Partial Public Class Form1
                     System.Threading.Thread.Sleep(2)
                 End If
             Catch ex As Exception
-                SyncLock RSR232_Poll_Lock
+                SyncLock RS232_Poll_Lock
                     If SerialPort1.IsOpen = False Then
-                        RSR232_Poll_Thread = Nothing
+                        RS232_Poll_Thread = Nothing
                         Exit Do
                     End If
                 End SyncLock

@@ -5,7 +5,7 @@ Module publicva
     Public Const C_DataTABSum As Integer = &H2008
 
     Public Const C_UART_COM_START As Integer = &HA3
-    Public Const C_UART_COM_TURE As Integer = &HA2
+    Public Const C_UART_COM_TRUE As Integer = &HA2
     Public Const C_UART_COM_ERROR As Integer = &HA1
     Public Const C_UART_COM_WRITEDATA As Integer = &H55
     Public Const C_UART_COM_READDATA As Integer = &H52
@@ -38,26 +38,26 @@ Module publicva
     ''' </summary>
     Public Password_I2CAddress_TAB() As Integer = {&HA0, &HA0}
 
-    Public RSR232Time As Integer
+    Public RS232Time As Integer
     Public Time_Count As Integer
     Public COM_Count As UInt32 = 0
     Public COM_SelectIndex As UInt32 = 0
-    Public RSR232Com As Byte
-    Public Rsr232Received_JS As Integer = 1
+    Public RS232Com As Byte
+    Public Rs232Received_JS As Integer = 1
     ''' <summary>
     ''' VB array bounds are upper indexes, so this holds 101 bytes; the send buffer is the same
     ''' size.
     ''' </summary>
-    Public Rsr232ReceivedBuffe(100) As Byte
-    Public Rsr232ReceivedBuffe_Index As Integer = 0
-    Public Rsr232SendBuffe(100) As Byte
+    Public Rs232ReceivedBuffer(100) As Byte
+    Public Rs232ReceivedBuffer_Index As Integer = 0
+    Public Rs232SendBuffer(100) As Byte
     Public ChannelNo As Integer = 0
     Public JianDouValue As Integer = 0
-    Public RSR232Stact As Integer = 0
+    Public RS232State As Integer = 0
     Public DataTAB_Index As Integer = 0
-    Public RSR232Page As Byte = 0
-    Public RSR232Add As Byte = 0
-    Public RSR232ByteJS As Byte = C_UART_RWDATALength
+    Public RS232Page As Byte = 0
+    Public RS232Add As Byte = 0
+    Public RS232ByteJS As Byte = C_UART_RWDATALength
 
     Public Channel_Tabl As String = "Channel_Data"
     ''' <summary>
@@ -82,8 +82,8 @@ Module publicva
     Public F_WritePassword As Boolean = False
     Public F_ReadPassword As Boolean = False
     Public F_ReadSerialNo As Boolean = False
-    Public F_COM_TrueOrFlase As Boolean = False
-    Public F_RSR232_End As Boolean = False
+    Public F_COM_TrueOrFalse As Boolean = False
+    Public F_RS232_End As Boolean = False
     Public F_None As Boolean = False
     ''' <summary>
     ''' Picks the frequency byte layout: False is BCD, most significant byte first.

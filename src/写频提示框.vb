@@ -5,7 +5,7 @@ Public Class 写频提示框
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Button1.Enabled = False
-        Form1.RSR232_Start(C_UART_COM_WRITEDATA)
+        Form1.RS232_Start(C_UART_COM_WRITEDATA)
     End Sub
 
     ''' <summary>

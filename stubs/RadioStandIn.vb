@@ -10,7 +10,7 @@ Imports System.IO
 Module RadioStandIn
     Const C_DataTABSum As Integer = &H2008
     Const C_UART_COM_START As Byte = &HA3
-    Const C_UART_COM_TURE As Byte = &HA2
+    Const C_UART_COM_TRUE As Byte = &HA2
     Const C_UART_COM_ERROR As Byte = &HA1
     Const C_UART_COM_WRITEDATA As Byte = &H55
     Const C_UART_COM_READDATA As Byte = &H52
@@ -54,7 +54,7 @@ Module RadioStandIn
                     ' password read).
                     InSession = Same(Pass, Own) OrElse Same(Own, New Byte() {&HFF, &HFF, &HFF}) _
                                 OrElse Same(Pass, New Byte() {Asc("5"), Asc("2"), Asc("0")})
-                    Answer(New Byte() {If(InSession, C_UART_COM_TURE, C_UART_COM_ERROR)})
+                    Answer(New Byte() {If(InSession, C_UART_COM_TRUE, C_UART_COM_ERROR)})
                     Console.WriteLine("handshake {0} -> {1}", HexText(Pass), If(InSession, "A2 accepted", "A1 wrong password"))
                 Case C_UART_COM_READDATA
                     Dim Head() As Byte = Take(3)
@@ -77,7 +77,7 @@ Module RadioStandIn
                         Console.WriteLine("write {0:X4} +{1}: refused, no answer", Address, Head(2))
                     Else
                         Array.Copy(Data, 0, Image, Address, Data.Length)
-                        Answer(New Byte() {C_UART_COM_TURE})
+                        Answer(New Byte() {C_UART_COM_TRUE})
                         Console.WriteLine("write {0:X4} +{1}", Address, Head(2))
                     End If
                 Case C_UART_COM_CLOSE
