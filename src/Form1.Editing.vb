@@ -96,20 +96,20 @@ Partial Public Class Form1
     Sub Input_Freq_culi(ByVal Rx_or_Tx_freq As String)
         'Where for single stepping frequency value
         Dim iFreq As Double
-        Dim Upper_selectdex As Integer
+        Dim Row_Index As Integer
         Dim iFreq_temp As Double
 
-        Upper_selectdex = DataGridView1.CurrentCell.RowIndex
+        Row_Index = DataGridView1.CurrentCell.RowIndex
 
         Try
             ' The result is an Object, so a returned String that is not a number fails here and
             ' takes the Catch.
-            iFreq = StringConvertToDouble(DataGridView1.Item(Rx_or_Tx_freq, Upper_selectdex).Value)
+            iFreq = StringConvertToDouble(DataGridView1.Item(Rx_or_Tx_freq, Row_Index).Value)
         Catch ex As Exception
             Call MsgBox_Freq()
             F_Freq = False
 
-            DataGridView1.Item(Rx_or_Tx_freq, Upper_selectdex).Value = ""
+            DataGridView1.Item(Rx_or_Tx_freq, Row_Index).Value = ""
             Exit Sub
         End Try
         F_Freq = True
@@ -119,12 +119,12 @@ Partial Public Class Form1
         If iFreq_temp = 0 Then
 
             Call MsgBox_Freq()
-            DataGridView1.Item(Rx_or_Tx_freq, Upper_selectdex).Value = ""
+            DataGridView1.Item(Rx_or_Tx_freq, Row_Index).Value = ""
             F_Freq = False
 
         Else
             ' Stored as text in the same fixed layout, e.g. 145.0125 is shown as "145.01250".
-            DataGridView1.Item(Rx_or_Tx_freq, Upper_selectdex).Value = String.Format("{0:000.00000}", iFreq_temp)
+            DataGridView1.Item(Rx_or_Tx_freq, Row_Index).Value = String.Format("{0:000.00000}", iFreq_temp)
         End If
 
     End Sub
@@ -360,15 +360,15 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
 
-        Dim Upper_selectdex As Integer
-        Dim Left_selectdex As Integer
+        Dim Row_Index As Integer
+        Dim Column_Index As Integer
 
-        Upper_selectdex = DataGridView1.CurrentCell.RowIndex
-        Left_selectdex = DataGridView1.CurrentCell.ColumnIndex
+        Row_Index = DataGridView1.CurrentCell.RowIndex
+        Column_Index = DataGridView1.CurrentCell.ColumnIndex
 
         ' In Visual Basic a Nothing cell value compares equal to "", so a row never filled in also
         ' counts as empty. A row without an RX frequency is wiped whole.
-        If "" = DataGridView1.Item("Column接收频率", Upper_selectdex).Value Then
+        If "" = DataGridView1.Item("Column接收频率", Row_Index).Value Then
             Call Channel_CLR()
             Exit Sub
         End If
@@ -376,14 +376,14 @@ Partial Public Class Form1
 
         ' Select Case takes the first match, so CHNameColumnIndex must not be 0, 1 or 2, or the
         ' alias case is never reached.
-        Select Case Left_selectdex
+        Select Case Column_Index
 
 
             Case 0
                 Call Input_Freq_culi("Column接收频率")
                 ' A new channel whose RX was accepted gets TX copied from RX plus the default
                 ' settings. A rejected one is cleared again.
-                If "" = DataGridView1.Item("Column发射频率", Upper_selectdex).Value Then
+                If "" = DataGridView1.Item("Column发射频率", Row_Index).Value Then
 
                     If True = F_Freq Then
                         Call Channel_Reset()
@@ -399,13 +399,13 @@ Partial Public Class Form1
 
             Case 2
                 ' While encode still holds the first list item, it follows the decode value.
-                If Column亚音频编码.Items(0) = DataGridView1.Item("Column亚音频编码", Upper_selectdex).Value Then
-                    DataGridView1.Item("Column亚音频编码", Upper_selectdex).Value = DataGridView1.Item("Column亚音频解码", Upper_selectdex).Value
+                If Column亚音频编码.Items(0) = DataGridView1.Item("Column亚音频编码", Row_Index).Value Then
+                    DataGridView1.Item("Column亚音频编码", Row_Index).Value = DataGridView1.Item("Column亚音频解码", Row_Index).Value
                 End If
 
             Case CHNameColumnIndex
-                If "" = DataGridView1.Item("Column信道别名", Upper_selectdex).Value Then
-                    DataGridView1.Item("Column信道别名", Upper_selectdex).Value = ""
+                If "" = DataGridView1.Item("Column信道别名", Row_Index).Value Then
+                    DataGridView1.Item("Column信道别名", Row_Index).Value = ""
                 End If
 
         End Select
@@ -414,13 +414,13 @@ Partial Public Class Form1
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
 
 
-        Dim Upper_selectdex As Integer
+        Dim Row_Index As Integer
 
-        Upper_selectdex = DataGridView1.CurrentCell.RowIndex
+        Row_Index = DataGridView1.CurrentCell.RowIndex
         ' An empty row can only be started from the RX frequency column, so focus and editing move
         ' there.
-        If "" = DataGridView1.Item("Column接收频率", Upper_selectdex).Value Then
-            DataGridView1.CurrentCell = DataGridView1.Rows.Item(Upper_selectdex).Cells(0)
+        If "" = DataGridView1.Item("Column接收频率", Row_Index).Value Then
+            DataGridView1.CurrentCell = DataGridView1.Rows.Item(Row_Index).Cells(0)
             DataGridView1.BeginEdit(True)
         End If
 

@@ -523,17 +523,17 @@ Partial Public Class Form1
         ReadLine_Text("信道表")
     End Sub
 
-    Private Shared Sub ApplyResouce(ByVal control As Control, ByVal res As ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResource(ByVal control As Control, ByVal res As ComponentModel.ComponentResourceManager)
         Dim c As Control
         Dim itemsCount As Integer
         Dim i As Integer
         For Each c In control.Controls
             res.ApplyResources(c, c.Name)
-            Call ApplyResouce(c, res)
+            Call ApplyResource(c, res)
             ' Tool strip items live in Items, not in Controls, so they are walked by the ToolStrip
             ' overload.
             If TypeOf c Is ToolStrip Then
-                Call ApplyResouce(DirectCast(c, ToolStrip), res)
+                Call ApplyResource(DirectCast(c, ToolStrip), res)
             End If
             If TypeOf c Is ComboBox Then
                 itemsCount = DirectCast(c, ComboBox).Items.Count - 1
@@ -558,16 +558,16 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Shared Sub ApplyResouce(ByVal toolstrip As ToolStrip, ByVal resources As ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResource(ByVal toolstrip As ToolStrip, ByVal resources As ComponentModel.ComponentResourceManager)
         If toolstrip.Items.Count > 0 Then
             Dim item As ToolStripItem
             For Each item In toolstrip.Items
-                ApplyResouce(item, resources)
+                ApplyResource(item, resources)
             Next item
         End If
     End Sub
 
-    Private Shared Sub ApplyResouce(ByVal item As ToolStripItem, ByVal resources As ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResource(ByVal item As ToolStripItem, ByVal resources As ComponentModel.ComponentResourceManager)
         resources.ApplyResources(item, item.Name)
         ' Drop-down items can nest, so this recurses through every level.
         If item.GetType().IsSubclassOf(GetType(ToolStripDropDownItem)) Then
@@ -575,7 +575,7 @@ Partial Public Class Form1
             If item2.DropDownItems.Count > 0 Then
                 Dim _item As ToolStripItem
                 For Each _item In item2.DropDownItems
-                    ApplyResouce(_item, resources)
+                    ApplyResource(_item, resources)
                 Next _item
             End If
         End If
@@ -601,7 +601,7 @@ Partial Public Class Form1
         '将文本更新到窗体上
 
         resources.ApplyResources(Me, "$this")
-        Call ApplyResouce(Me, resources)
+        Call ApplyResource(Me, resources)
 
         '========================================================================
         '更新窗体1的部分列表
@@ -680,15 +680,15 @@ Partial Public Class Form1
         '读频
         resources = New ComponentModel.ComponentResourceManager(GetType(读频提示框))
         resources.ApplyResources(读频提示框, "$this")
-        Call ApplyResouce(读频提示框, resources)
+        Call ApplyResource(读频提示框, resources)
         '写频
         resources = New ComponentModel.ComponentResourceManager(GetType(写频提示框))
         resources.ApplyResources(写频提示框, "$this")
-        Call ApplyResouce(写频提示框, resources)
+        Call ApplyResource(写频提示框, resources)
         '关于
         resources = New ComponentModel.ComponentResourceManager(GetType(AboutBox关于))
         resources.ApplyResources(AboutBox关于, "$this")
-        Call ApplyResouce(AboutBox关于, resources)
+        Call ApplyResource(AboutBox关于, resources)
     End Sub
 
     Private Sub TextBox发射频率_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox发射频率.LostFocus
