@@ -797,7 +797,7 @@ Partial Public Class Form1
         i = &H500
         j = i
 
-        Dim bb() As String = {
+        Dim CTCSS_Disp_TAB() As String = {
                                       " 630 670",
                                       " 693 719",
                                       " 744 770",
@@ -826,16 +826,16 @@ Partial Public Class Form1
                                       "2541    "}
         ' Each string must be exactly 8 characters, since a shorter one throws. GetASCIIIndex maps
         ' them one by one into 26 slots, &H500-&H5CF.
-        For k = 0 To UBound(bb)
+        For k = 0 To UBound(CTCSS_Disp_TAB)
             For l As Integer = 0 To 7 Step 1
-                Channel_Data_Byte(j + (k * 8) + l) = GetASCIIIndex(bb(k)(l))
+                Channel_Data_Byte(j + (k * 8) + l) = GetASCIIIndex(CTCSS_Disp_TAB(k)(l))
             Next
         Next
 
         '-----------40码---------------
         i = &H600
         j = i
-        Dim aa() As String = {
+        Dim Disp_Text_TAB() As String = {
                               " RADIO  ",
                               "SAVE ?  ",
                               "LOAD ?  ",
@@ -875,9 +875,9 @@ Partial Public Class Form1
                                 }
         ' The 36 strings of 8 characters fill &H600-&H71F exactly, up to the menu table at &H720.
         ' An extra string would overlap that table, and a shorter one throws.
-        For k = 0 To UBound(aa)
+        For k = 0 To UBound(Disp_Text_TAB)
             For l As Integer = 0 To 7 Step 1
-                Channel_Data_Byte(j + (k * 8) + l) = GetASCIIIndex(aa(k)(l))
+                Channel_Data_Byte(j + (k * 8) + l) = GetASCIIIndex(Disp_Text_TAB(k)(l))
             Next
         Next
 
@@ -986,7 +986,7 @@ Partial Public Class Form1
         '-----------扫描和菜单名称---------------
         i = &H780
 
-        Dim aa2(,) As String = {
+        Dim Menu_Name_TAB(,) As String = {
                                 {"SCAN  "},
                                 {"TOT   "},
                                 {"VOX   "},
@@ -1027,15 +1027,15 @@ Partial Public Class Form1
                                 }
         ' Each name must be exactly 6 characters. Slots are 8 bytes apart, so bytes 6 and 7 of
         ' each slot keep 0xFF. The 37 slots end at &H8A7.
-        For k = 0 To UBound(aa2)
+        For k = 0 To UBound(Menu_Name_TAB)
             For l As Integer = 0 To 5 Step 1
-                Channel_Data_Byte(i + (k * 8) + l) = GetASCIIIndex(aa2(k, 0)(l))
+                Channel_Data_Byte(i + (k * 8) + l) = GetASCIIIndex(Menu_Name_TAB(k, 0)(l))
             Next
         Next
 
         '-----------默认音符---------------
         i = &H900
-        Dim kk() As Integer = {
+        Dim Note_Freq_TAB() As Integer = {
                                       262, 293, 329, 349, 392, 440, 494,
                                       523, 586, 658, 697, 783, 879, 987,
                                       1045, 1171, 1316, 1393, 1563, 1755, 1971,
@@ -1046,11 +1046,11 @@ Partial Public Class Form1
                                       1709, 1755, 1800
                             }
 
-        For j = 0 To UBound(kk)
+        For j = 0 To UBound(Note_Freq_TAB)
             ' Each note is multiplied by 16 and stored high byte first: 440 gives 7040 = &H1B80,
             ' stored as 1B 80. Values must stay below 4096. The 52 entries fill &H900-&H967.
-            Channel_Data_Byte(i + j * 2) = kk(j) * 16 \ &H100
-            Channel_Data_Byte(i + j * 2 + 1) = kk(j) * 16 Mod &H100
+            Channel_Data_Byte(i + j * 2) = Note_Freq_TAB(j) * 16 \ &H100
+            Channel_Data_Byte(i + j * 2 + 1) = Note_Freq_TAB(j) * 16 Mod &H100
         Next
 
         '-----------开关按键音---------------
@@ -1146,7 +1146,7 @@ Partial Public Class Form1
         Channel_Data_Byte(k + 1 + 0) = 0
         For j = 1 To Channel_Data_Byte(k + 0) Step 1
             ' Tones use indices 22 to 51, each with gap value 10. 51 is also the last index of the
-            ' 52-entry kk table.
+            ' 52-entry Note_Freq_TAB table.
             Channel_Data_Byte(k + 0 + j * 2) = j + 21 + 0
             Channel_Data_Byte(k + 1 + j * 2) = 10  '间隔
 
