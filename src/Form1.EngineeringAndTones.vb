@@ -210,13 +210,12 @@ Partial Public Class Form1
         Dim dValue As Double
         ' The length test guards Substring on an empty box; empty text goes to the numeric branch.
         If Cmb.Length > 0 AndAlso Cmb.Substring(0, 1) = "D" Then
-            Dim StringTmp As String = Cmb
-            If StringTmp.Length <> 5 Then
+            If Cmb.Length <> 5 Then
                 Me.ComboBox亚音频解码.Text = Me.ComboBox亚音频解码.Items(0)
                 Exit Sub
             End If
 
-            If StringTmp.Substring(4, 1) = "N" Or StringTmp.Substring(4, 1) = "I" Then
+            If Cmb.Substring(4, 1) = "N" Or Cmb.Substring(4, 1) = "I" Then
             Else
                 Me.ComboBox亚音频解码.Text = Me.ComboBox亚音频解码.Items(0)
             End If
@@ -250,13 +249,12 @@ Partial Public Class Form1
         Dim Cmb As String = Me.ComboBox亚音频编码.Text
         Dim SXValue As Double
         If Cmb.Length > 0 AndAlso Cmb.Substring(0, 1) = "D" Then
-            Dim StringTmp As String = Cmb
-            If StringTmp.Length <> 5 Then
+            If Cmb.Length <> 5 Then
                 Me.ComboBox亚音频编码.Text = Me.ComboBox亚音频编码.Items(0)
                 Exit Sub
             End If
 
-            If StringTmp.Substring(4, 1) = "N" Or StringTmp.Substring(4, 1) = "I" Then
+            If Cmb.Substring(4, 1) = "N" Or Cmb.Substring(4, 1) = "I" Then
             Else
                 Me.ComboBox亚音频编码.Text = Me.ComboBox亚音频编码.Items(0)
                 Exit Sub

@@ -273,9 +273,8 @@ Partial Public Class Form1
 
         '-----------机器型号---------------
         i = &H10
-        Dim bts As String = "SMP-328"
         Dim btsn() As Byte
-        btsn = System.Text.Encoding.UTF8.GetBytes(bts)
+        btsn = System.Text.Encoding.UTF8.GetBytes("SMP-328")
         ' Seven bytes fill &H10-&H16 with no padding. &H17 keeps the 0xFF from the initial fill.
         For j = 0 To UBound(btsn) Step 1
             Channel_Data_Byte(i + j) = btsn(j)
@@ -657,7 +656,7 @@ Partial Public Class Form1
         '-----------按键自定义---------------
         i = &H400
 
-        Dim j8 As Integer = i
+        Dim j8 As Integer
         Dim btsKey() As Byte
         ReDim btsKey(19)
         btsKey(0) = &H7
@@ -683,7 +682,7 @@ Partial Public Class Form1
         btsKey(19) = C_Key_LAMP
 
         For j = 0 To UBound(btsKey) Step 1
-            Channel_Data_Byte(j8 + j) = btsKey(j)
+            Channel_Data_Byte(i + j) = btsKey(j)
         Next
 
         '-----------静噪等级表---------------

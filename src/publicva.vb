@@ -61,9 +61,9 @@ Module publicva
 
     Public Channel_Tabl As String = "Channel_Data"
     ''' <summary>
-    ''' Upper bound &amp;H2008 gives &amp;H2009 bytes, one more than C_DataTABSum.
+    ''' Indexes 0 to C_DataTABSum, so one byte more than C_DataTABSum.
     ''' </summary>
-    Public Channel_Data_Byte(&H2008) As Byte
+    Public Channel_Data_Byte(C_DataTABSum) As Byte
 
     ''' <summary>
     ''' Three bytes, indexes 0 to 2.
