@@ -26,7 +26,7 @@ Public Class FileTests
     End Function
 
     ''' <summary>
-    ''' Jobs 6 and 7: a screen saved, cleared by 新建 and opened again comes back the same.
+    ''' A screen saved, cleared by 新建 and opened again comes back the same.
     ''' </summary>
     <Fact>
     Sub Save_New_Open_GivesTheScreenBack()

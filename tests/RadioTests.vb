@@ -66,7 +66,7 @@ Public Class RadioTests
     End Sub
 
     ''' <summary>
-    ''' Job 8: a stand-in holding two channels and some settings shows on the screen.
+    ''' A stand-in holding two channels and some settings shows on the screen.
     ''' </summary>
     <Fact>
     Sub Read_ShowsTheRadiosChannelsAndSettings()
@@ -90,7 +90,7 @@ Public Class RadioTests
     End Sub
 
     ''' <summary>
-    ''' Job 9: the screen's channels land in the radio, and a read gives them back.
+    ''' The screen's channels land in the radio, and a read gives them back.
     ''' </summary>
     <Fact>
     Sub Write_PutsTheChannelsInTheRadio()
@@ -108,7 +108,7 @@ Public Class RadioTests
     End Sub
 
     ''' <summary>
-    ''' Job 11: a calibration value written by Button3 comes back by Button2.
+    ''' A calibration value written by Button3 comes back by Button2.
     ''' </summary>
     <Fact>
     Sub EngineeringWriteThenRead_KeepsTheCalibration()
@@ -131,7 +131,7 @@ Public Class RadioTests
     End Sub
 
     ''' <summary>
-    ''' Job 12: F8, with its box checked and the engineering box shown, writes every block by
+    ''' F8, with its box checked and the engineering box shown, writes every block by
     ''' itself.
     ''' </summary>
     <Fact>
@@ -152,7 +152,7 @@ Public Class RadioTests
     End Sub
 
     ''' <summary>
-    ''' Job 13: a new password is stored; a write with the old one is refused; a read shows it.
+    ''' A new password is stored; a write with the old one is refused; a read shows it.
     ''' </summary>
     <Fact>
     Sub PasswordChange_RefusesTheOldOneAndReadsBack()
@@ -176,7 +176,7 @@ Public Class RadioTests
     End Sub
 
     ''' <summary>
-    ''' Job 14: a refreshed list keeps the chosen port; with no answer, or a port that will not
+    ''' A refreshed list keeps the chosen port; with no answer, or a port that will not
     ''' open, the next port is tried; with none answering the transfer stops with its message.
     ''' </summary>
     <Fact>

@@ -15,7 +15,7 @@ Public Class ScreenTests
     End Sub
 
     ''' <summary>
-    ''' Job 2: each flag switches captions and lists, rewrites 语言, and keeps the channels.
+    ''' Each flag switches captions and lists, rewrites 语言, and keeps the channels.
     ''' </summary>
     <Fact>
     Sub SwitchLanguage_ChangesTextsAndKeepsTheChannels()
@@ -39,7 +39,7 @@ Public Class ScreenTests
     End Sub
 
     ''' <summary>
-    ''' Job 3: 新建 puts the defaults back and blanks every channel.
+    ''' 新建 puts the defaults back and blanks every channel.
     ''' </summary>
     <Fact>
     Sub New_ResetsSettingsAndBlanksChannels()
@@ -53,7 +53,7 @@ Public Class ScreenTests
     End Sub
 
     ''' <summary>
-    ''' Job 4: an RX entry is snapped to the grid and fills the row; an out-of-range one is
+    ''' An RX entry is snapped to the grid and fills the row; an out-of-range one is
     ''' refused with a message and the row is cleared.
     ''' </summary>
     <Fact>
@@ -78,7 +78,7 @@ Public Class ScreenTests
     End Sub
 
     ''' <summary>
-    ''' Job 4's rules: a typed DCS code joins both tone lists and the encode cell follows the
+    ''' Channel entry's rules: a typed DCS code joins both tone lists and the encode cell follows the
     ''' decode; a typed whole-number tone goes into the image; the alias takes only the radio's
     ''' characters, letters in either case, with one message an edit.
     ''' </summary>
@@ -108,7 +108,7 @@ Public Class ScreenTests
     End Sub
 
     ''' <summary>
-    ''' Job 5: the VFO keeps the offset direction and value in step with TX; an offset that takes
+    ''' The VFO keeps the offset direction and value in step with TX; an offset that takes
     ''' TX out of range drops back to simplex.
     ''' </summary>
     <Fact>
@@ -135,7 +135,7 @@ Public Class ScreenTests
     End Sub
 
     ''' <summary>
-    ''' Job 10: the right code shows the engineering box, a wrong one hides it.
+    ''' The right code shows the engineering box, a wrong one hides it.
     ''' </summary>
     <Fact>
     Sub Unlock_RightCodeShowsWrongCodeHides()

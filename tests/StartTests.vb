@@ -1,7 +1,7 @@
 Public Class StartTests
 
     ''' <summary>
-    ''' Jobs 16 and 1: 退出 ends the program; a new start loads the main window with its defaults.
+    ''' 退出 ends the program; a new start loads the main window with its defaults.
     ''' </summary>
     <Fact>
     Sub Exit_ThenStart_LoadsTheDefaults()
@@ -28,7 +28,7 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' Job 15: 关于 shows the program's name and version.
+    ''' 关于 shows the program's name and version.
     ''' </summary>
     <Fact>
     Sub About_ShowsNameAndVersion()
