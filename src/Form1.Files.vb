@@ -1,5 +1,3 @@
-Imports System.IO
-Imports System.Security.Cryptography
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,8 +1,3 @@
-Imports System.Timers 
-Imports System.Text
-Imports System.IO.Ports
-Imports Microsoft.VisualBasic
-Imports System.Drawing.Drawing2D
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
