@@ -60,8 +60,8 @@ Partial Public Class Form1
 
         Channel_Data_Byte(C_FRAddress + 12) += ComboBoxSCR.SelectedIndex << 6               '扰频
         Channel_Data_Byte(C_FRAddress + 12) += ComboBoxDTMF.SelectedIndex << 7             'DTMF
-        ' Byte C_FRAddress + 13 holds offset direction in bits 3-4, inversion in bit 5 and whisper in bit 6.
-        ' Bits 0-2 and 7 stay 0.
+        ' Byte C_FRAddress + 13 holds offset direction in bits 3-4, inversion in bit 5 and whisper
+        ' in bit 6. Bits 0-2 and 7 stay 0.
         Channel_Data_Byte(C_FRAddress + 13) = ComboBox倒频.SelectedIndex << 5             '信号倒置
         Channel_Data_Byte(C_FRAddress + 13) += ComboBox耳语.SelectedIndex << 6  '耳语
         Channel_Data_Byte(C_FRAddress + 13) += ComboBox差频方向.SelectedIndex << 3
@@ -100,8 +100,8 @@ Partial Public Class Form1
                 CTCSS_DCS_Freq_Write(Channel_Num * 16 + C_CHAddress + 8, DataGridView1.Item("Column亚音频解码", Channel_Num).Value)                    '亚音频解码
                 CTCSS_DCS_Freq_Write(Channel_Num * 16 + C_CHAddress + 10, DataGridView1.Item("Column亚音频编码", Channel_Num).Value)                    '亚音频编码
 
-                ' Same bit layout as byte C_FRAddress + 12 above. Each cell must hold one of its column's
-                ' items, because Items.IndexOf gives -1 otherwise.
+                ' Same bit layout as byte C_FRAddress + 12 above. Each cell must hold one of its
+                ' column's items, because Items.IndexOf gives -1 otherwise.
                 Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) = Column繁忙禁发.Items.IndexOf(DataGridView1.Item("Column繁忙禁发", Channel_Num).Value)                '繁忙禁发
                 Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) += Column宽窄带.Items.IndexOf(DataGridView1.Item("Column宽窄带", Channel_Num).Value) << 2           '带宽
                 Channel_Data_Byte(Channel_Num * 16 + C_CHAddress + 12) += Column压扩.Items.IndexOf(DataGridView1.Item("Column压扩", Channel_Num).Value) << 3           '压扩
